@@ -1,0 +1,68 @@
+using System;
+using System.Runtime.InteropServices;
+using System.Runtime.InteropServices.ComTypes;
+
+namespace PrileRel
+{
+	/// <summary>
+	/// EventProvider instance for the __MapObject event interface.
+	/// </summary>
+	internal sealed class __MapObject_EventProvider : __MapObject_Event,  IDisposable
+	{
+		// IConnectionPointContainer object for performing the connection.
+		private IConnectionPointContainer m_ConnectionPointContainer;
+
+		// IConnectionPoint object found on the container.
+		private IConnectionPoint m_ConnectionPoint;
+
+		// Array of event sinks that have been registered.
+		private System.Collections.ArrayList m_aEventSinkHelpers;
+
+		// Initialize the storage for this EventProvider instance.
+		private void Init()
+		{		
+			// The connection point is looked up on the container by this interface ID; the found
+			// point is only stored here, and sinks are attached to it later.
+			IConnectionPoint pCP = null;
+			Guid g = new Guid((uint)0x76bedff8,(ushort)0xb8cb,(ushort)0x42d7,(byte)161,(byte)157,(byte)24,(byte)207,(byte)67,(byte)202,(byte)203,(byte)171);
+			m_ConnectionPointContainer.FindConnectionPoint(ref g, out pCP);
+			m_ConnectionPoint = (IConnectionPoint) pCP;
+            // Sink helpers are kept so each one's cookie can be passed back when it is
+            // disconnected.
+            m_aEventSinkHelpers = new System.Collections.ArrayList();
+		}
+
+		// Constructor.
+		public __MapObject_EventProvider(Object ConnectionPointContainer)
+		{			
+			// The cast throws InvalidCastException when the object does not implement
+			// IConnectionPointContainer; Init is not called here, so nothing is looked up yet.
+			m_ConnectionPointContainer = (IConnectionPointContainer) ConnectionPointContainer;		
+		}
+
+		// IDisposable implementation.
+		public void Dispose()
+		{
+			// Suppress finalization for this object.
+			GC.SuppressFinalize(this);
+		}
+	}
+
+	/// <summary>
+	/// EventSink helper object for the __MapObject event interface.
+	/// </summary>
+	[ClassInterface(ClassInterfaceType.None),TypeLibType(TypeLibTypeFlags.FHidden)]
+	public sealed class __MapObject_SinkHelper : __MapObject
+	{
+		/// <summary>
+		/// The cookie is zero until this sink has been advised on a connection point.
+		/// </summary>
+		public int m_dwCookie;
+
+		// Constructor.
+		internal __MapObject_SinkHelper()
+		{			
+			m_dwCookie = 0;
+		}
+	}
+}
