@@ -8,7 +8,7 @@ Imports System.Text
 Imports System.Net
 Imports System.Web
 
-Public Class Form1
+Public Class frmPccI30
     Private PrintTableWork As DataTable
     Private FData As New List(Of setSclData)
     Private fsetSclData As New setSclData

@@ -10,7 +10,7 @@ Imports FastReport.Export.Image
 ''' "sampleSelfTest", renders it with the FastReport template and writes sampleSelfTest.png, all
 ''' beside the executable.
 ''' </summary>
-Public Class Form1
+Public Class frmPccI80_2
 
     Private FData As List(Of setSclData) = New List(Of setSclData)()
     Private fsetSclData As setSclData = New setSclData()

@@ -2,7 +2,7 @@
 ''' Form1_Load reads the command line and runs one export path. Each path closes the form when it
 ''' finishes without error, and the buttons run the same handlers.
 ''' </summary>
-Public Class Form1
+Public Class frmPccI80
 
     Dim strPath As String = "" '資料庫路徑
     Dim strPassword As String = "" '資料庫密碼
