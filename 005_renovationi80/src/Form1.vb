@@ -209,7 +209,7 @@ Public Class frmPccI80
             dataSet2.Tables.Add(PrintTableWork_BMSBLDD)
 
             report1.RegisterData(dataSet2)
-            report1.GetDataSource("BMSBLD_BLK_i80_A0").Enabled = True
+            report1.GetDataSource("BMSBLDD_i80_A0").Enabled = True
             Dim dataSet3 As New DataSet()
             dataSet3.Tables.Add(PrintTableWork_BMSBLD_BLK)
 

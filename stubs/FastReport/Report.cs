@@ -1,8 +1,9 @@
 // Stand-in for FastReport (not served by NuGet): only the members this project calls.
 // Load reads a .frx template (XML): the TableDataSource elements of its Dictionary, and per
 // ReportPage (PaperWidth/PaperHeight in mm) its TextObjects (Left, Top, Width, Height in
-// 1/96 inch, Text). A TextObject inside a DataBand whose DataSource names a table repeats once
-// per row of that table, the band's Height apart; elsewhere [Table.Column] takes the first row.
+// 1/96 inch, Text), directly on the page or in bands (Top, Height). The TextObjects of a band
+// whose DataSource names a table repeat once per row of that table, pushing later bands down;
+// elsewhere [Table.Column] takes the table's first row. The page grows to hold what it prints.
 // Prepare fills the texts from the registered, enabled tables; Export writes each page as a PNG
 // at the export's resolution, the filled texts kept in the PNG's iTXt "Comment" chunk.
 using System;
@@ -110,21 +111,22 @@ namespace FastReport
             foreach (XElement page in template.Descendants("ReportPage"))
             {
                 PreparedPage prepared = new PreparedPage { WidthMm = Number(page, "PaperWidth", 210), HeightMm = Number(page, "PaperHeight", 297) };
-                foreach (XElement text in page.Descendants("TextObject"))
+                float shift = 0;
+                foreach (XElement band in page.Elements())
                 {
-                    XElement band = text.Parent;
-                    string bandSource = band.Name.LocalName == "DataBand" ? (string)band.Attribute("DataSource") : null;
+                    bool isText = band.Name.LocalName == "TextObject";
+                    string bandSource = isText ? null : (string)band.Attribute("DataSource");
                     DataTable table = EnabledTable(bandSource);
                     int count = table != null ? table.Rows.Count : 1;
+                    float bandTop = isText ? 0 : Number(band, "Top", 0) + shift, height = Number(band, "Height", 0);
                     for (int i = 0; i < count; i++)
-                    {
-                        float top = Number(text, "Top", 0) + Number(band, "Top", 0) + i * Number(band, "Height", 0);
-                        prepared.Texts.Add(new PreparedText
+                        foreach (XElement text in isText ? new[] { band } : band.Elements("TextObject"))
                         {
-                            Bounds = new RectangleF(Number(text, "Left", 0), top, Number(text, "Width", 100), Number(text, "Height", 19)),
-                            Text = Fill((string)text.Attribute("Text"), bandSource, table != null ? table.Rows[i] : null)
-                        });
-                    }
+                            RectangleF bounds = new RectangleF(Number(text, "Left", 0), bandTop + i * height + Number(text, "Top", 0), Number(text, "Width", 100), Number(text, "Height", 19));
+                            prepared.HeightMm = Math.Max(prepared.HeightMm, bounds.Bottom / 96f * 25.4f);
+                            prepared.Texts.Add(new PreparedText { Bounds = bounds, Text = Fill((string)text.Attribute("Text"), bandSource, table != null ? table.Rows[i] : null) });
+                        }
+                    if (!isText) shift += (count - 1) * height;
                 }
                 PreparedPages.Add(prepared);
             }
