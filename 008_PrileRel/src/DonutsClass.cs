@@ -20,11 +20,11 @@ namespace PrileRel {
         [System.Runtime.InteropServices.DispIdAttribute(1610809345)]
         [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
         public virtual extern Donut Add(
-                    [System.Runtime.InteropServices.InAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
                     [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
                     FMEOBJECTSLib.FMEOFeature feature, 
-                    [System.Runtime.InteropServices.InAttribute(true)]
-                    [System.Runtime.InteropServices.OutAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
+                    [System.Runtime.InteropServices.OutAttribute()]
                     [System.Runtime.InteropServices.OptionalAttribute()]
                     [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)]
                     ref string sKey);
@@ -32,8 +32,8 @@ namespace PrileRel {
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(1610809346)]
         public virtual extern void Remove(
-                    [System.Runtime.InteropServices.InAttribute(true)]
-                    [System.Runtime.InteropServices.OutAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
+                    [System.Runtime.InteropServices.OutAttribute()]
                     [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Struct)]
                     ref object vntIndexKey);
         

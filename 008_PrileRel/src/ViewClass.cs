@@ -1,7 +1,6 @@
 using System;
 using System.Runtime.InteropServices;
 using System.Runtime.CompilerServices;
-using stdole;
 using VBA;
 using FMEOBJECTSLib;
 using LannezaDrawP;

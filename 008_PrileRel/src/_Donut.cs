@@ -21,39 +21,39 @@ namespace PrileRel {
         /// </summary>
         [System.Runtime.InteropServices.DispIdAttribute(1610809350)]
         void Draw(
-                    [System.Runtime.InteropServices.InAttribute(true)]
-                    [System.Runtime.InteropServices.OutAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
+                    [System.Runtime.InteropServices.OutAttribute()]
                     [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
                     ref View View1, 
-                    [System.Runtime.InteropServices.InAttribute(true)]
-                    [System.Runtime.InteropServices.OutAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
+                    [System.Runtime.InteropServices.OutAttribute()]
                     ref int hDC, 
-                    [System.Runtime.InteropServices.InAttribute(true)]
-                    [System.Runtime.InteropServices.OutAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
+                    [System.Runtime.InteropServices.OutAttribute()]
                     [System.Runtime.InteropServices.OptionalAttribute()]
                     [System.Runtime.InteropServices.DefaultParameterValueAttribute(true)]
                     ref bool DrawGraphic, 
-                    [System.Runtime.InteropServices.InAttribute(true)]
-                    [System.Runtime.InteropServices.OutAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
+                    [System.Runtime.InteropServices.OutAttribute()]
                     [System.Runtime.InteropServices.OptionalAttribute()]
                     [System.Runtime.InteropServices.DefaultParameterValueAttribute(false)]
                     ref bool DrawLabel, 
-                    [System.Runtime.InteropServices.InAttribute(true)]
-                    [System.Runtime.InteropServices.OutAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
+                    [System.Runtime.InteropServices.OutAttribute()]
                     [System.Runtime.InteropServices.OptionalAttribute()]
                     [System.Runtime.InteropServices.DefaultParameterValueAttribute(true)]
                     ref bool CheckBoundary, 
-                    [System.Runtime.InteropServices.InAttribute(true)]
-                    [System.Runtime.InteropServices.OutAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
+                    [System.Runtime.InteropServices.OutAttribute()]
                     [System.Runtime.InteropServices.OptionalAttribute()]
                     [System.Runtime.InteropServices.DefaultParameterValueAttribute(true)]
                     ref bool EnableSizeFilter, 
-                    [System.Runtime.InteropServices.InAttribute(true)]
-                    [System.Runtime.InteropServices.OutAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
+                    [System.Runtime.InteropServices.OutAttribute()]
                     [System.Runtime.InteropServices.OptionalAttribute()]
                     [System.Runtime.InteropServices.DefaultParameterValueAttribute(false)]
                     ref bool DrawShadow, 
-                    [System.Runtime.InteropServices.InAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
                     [System.Runtime.InteropServices.OptionalAttribute()]
                     [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
                     [System.Runtime.CompilerServices.IDispatchConstantAttribute()]
@@ -66,32 +66,32 @@ namespace PrileRel {
         /// </summary>
         [System.Runtime.InteropServices.DispIdAttribute(1610809351)]
         void PrintObject(
-                            [System.Runtime.InteropServices.InAttribute(true)]
-                            [System.Runtime.InteropServices.OutAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
+                            [System.Runtime.InteropServices.OutAttribute()]
                             [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
                             ref View View1, 
-                            [System.Runtime.InteropServices.InAttribute(true)]
-                            [System.Runtime.InteropServices.OutAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
+                            [System.Runtime.InteropServices.OutAttribute()]
                             ref int hDC, 
-                            [System.Runtime.InteropServices.InAttribute(true)]
-                            [System.Runtime.InteropServices.OutAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
+                            [System.Runtime.InteropServices.OutAttribute()]
                             ref LannezaDrawP.POINTAPI Offset, 
-                            [System.Runtime.InteropServices.InAttribute(true)]
-                            [System.Runtime.InteropServices.OutAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
+                            [System.Runtime.InteropServices.OutAttribute()]
                             [System.Runtime.InteropServices.OptionalAttribute()]
                             [System.Runtime.InteropServices.DefaultParameterValueAttribute(true)]
                             ref bool DrawGraphic, 
-                            [System.Runtime.InteropServices.InAttribute(true)]
-                            [System.Runtime.InteropServices.OutAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
+                            [System.Runtime.InteropServices.OutAttribute()]
                             [System.Runtime.InteropServices.OptionalAttribute()]
                             [System.Runtime.InteropServices.DefaultParameterValueAttribute(false)]
                             ref bool DrawLabel, 
-                            [System.Runtime.InteropServices.InAttribute(true)]
-                            [System.Runtime.InteropServices.OutAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
+                            [System.Runtime.InteropServices.OutAttribute()]
                             [System.Runtime.InteropServices.OptionalAttribute()]
                             [System.Runtime.InteropServices.DefaultParameterValueAttribute(true)]
                             ref bool EnableSizeFilter, 
-                            [System.Runtime.InteropServices.InAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
                             [System.Runtime.InteropServices.OptionalAttribute()]
                             [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
                             [System.Runtime.CompilerServices.IDispatchConstantAttribute()]
@@ -99,10 +99,10 @@ namespace PrileRel {
         
         [System.Runtime.InteropServices.DispIdAttribute(1610809352)]
         void DrawVertices(
-                            [System.Runtime.InteropServices.InAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
                             int hDC, 
-                            [System.Runtime.InteropServices.InAttribute(true)]
-                            [System.Runtime.InteropServices.OutAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
+                            [System.Runtime.InteropServices.OutAttribute()]
                             [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.SafeArray, SafeArraySubType=System.Runtime.InteropServices.VarEnum.VT_RECORD, SafeArrayUserDefinedSubType=typeof(LannezaDrawP.POINTAPI))]
                             ref System.Array pPoint);
         
@@ -112,7 +112,7 @@ namespace PrileRel {
         /// </summary>
         [System.Runtime.InteropServices.DispIdAttribute(1610809353)]
         void Mark(
-                    [System.Runtime.InteropServices.InAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
                     int hDC);
         
         /// <summary>
@@ -121,13 +121,13 @@ namespace PrileRel {
         /// </summary>
         [System.Runtime.InteropServices.DispIdAttribute(1610809354)]
         void MarkMove(
-                        [System.Runtime.InteropServices.InAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
                         int hDC, 
-                        [System.Runtime.InteropServices.InAttribute(true)]
-                        [System.Runtime.InteropServices.OutAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
+                        [System.Runtime.InteropServices.OutAttribute()]
                         ref LannezaDrawP.POINTAPI PreDelta, 
-                        [System.Runtime.InteropServices.InAttribute(true)]
-                        [System.Runtime.InteropServices.OutAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
+                        [System.Runtime.InteropServices.OutAttribute()]
                         ref LannezaDrawP.POINTAPI Delta);
         
         /// <summary>
@@ -137,8 +137,8 @@ namespace PrileRel {
         /// </summary>
         [System.Runtime.InteropServices.DispIdAttribute(1610809355)]
         void Move(
-                    [System.Runtime.InteropServices.InAttribute(true)]
-                    [System.Runtime.InteropServices.OutAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
+                    [System.Runtime.InteropServices.OutAttribute()]
                     ref LannezaDrawP.DPOINTAPI Delta);
         
         /// <summary>
@@ -146,10 +146,10 @@ namespace PrileRel {
         /// </summary>
         [System.Runtime.InteropServices.DispIdAttribute(1610809356)]
         void Rotate(
-                    [System.Runtime.InteropServices.InAttribute(true)]
-                    [System.Runtime.InteropServices.OutAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
+                    [System.Runtime.InteropServices.OutAttribute()]
                     ref LannezaDrawP.DPOINTAPI Origin, 
-                    [System.Runtime.InteropServices.InAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
                     double Degree);
         
         /// <summary>
@@ -158,22 +158,22 @@ namespace PrileRel {
         /// </summary>
         [System.Runtime.InteropServices.DispIdAttribute(1610809357)]
         void DoScale(
-                        [System.Runtime.InteropServices.InAttribute(true)]
-                        [System.Runtime.InteropServices.OutAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
+                        [System.Runtime.InteropServices.OutAttribute()]
                         ref LannezaDrawP.DPOINTAPI ShiftValue, 
-                        [System.Runtime.InteropServices.InAttribute(true)]
-                        [System.Runtime.InteropServices.OutAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
+                        [System.Runtime.InteropServices.OutAttribute()]
                         ref LannezaDrawP.DPOINTAPI BasePoint, 
-                        [System.Runtime.InteropServices.InAttribute(true)]
-                        [System.Runtime.InteropServices.OutAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
+                        [System.Runtime.InteropServices.OutAttribute()]
                         ref double RotateAngle, 
-                        [System.Runtime.InteropServices.InAttribute(true)]
-                        [System.Runtime.InteropServices.OutAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
+                        [System.Runtime.InteropServices.OutAttribute()]
                         ref LannezaDrawP.DPOINTAPI ScaleFactor);
         
         [System.Runtime.InteropServices.DispIdAttribute(1610809358)]
         void UnMark(
-                        [System.Runtime.InteropServices.InAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
                         int hDC);
         
         /// <summary>
@@ -182,11 +182,11 @@ namespace PrileRel {
         /// </summary>
         [System.Runtime.InteropServices.DispIdAttribute(1610809359)]
         void Init(
-                    [System.Runtime.InteropServices.InAttribute(true)]
-                    [System.Runtime.InteropServices.OutAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
+                    [System.Runtime.InteropServices.OutAttribute()]
                     [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
                     ref FMEOBJECTSLib.FMEOFeature feature, 
-                    [System.Runtime.InteropServices.InAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
                     [System.Runtime.InteropServices.OptionalAttribute()]
                     [System.Runtime.InteropServices.DefaultParameterValueAttribute(false)]
                     bool FromLayerDraw);
@@ -198,15 +198,15 @@ namespace PrileRel {
         [System.Runtime.InteropServices.DispIdAttribute(1610809360)]
         [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.VariantBool)]
         bool IsEnveloped(
-                            [System.Runtime.InteropServices.InAttribute(true)]
-                            [System.Runtime.InteropServices.OutAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
+                            [System.Runtime.InteropServices.OutAttribute()]
                             ref LannezaDrawP.RECT Area);
         
         [System.Runtime.InteropServices.DispIdAttribute(1610809361)]
         [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.VariantBool)]
         bool IsHit(
-                    [System.Runtime.InteropServices.InAttribute(true)]
-                    [System.Runtime.InteropServices.OutAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
+                    [System.Runtime.InteropServices.OutAttribute()]
                     ref LannezaDrawP.POINTAPI pt);
         
         /// <summary>
@@ -216,12 +216,12 @@ namespace PrileRel {
         [System.Runtime.InteropServices.DispIdAttribute(1610809362)]
         [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.VariantBool)]
         bool IsOnVertices(
-                            [System.Runtime.InteropServices.InAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
                             float X, 
-                            [System.Runtime.InteropServices.InAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
                             float Y, 
-                            [System.Runtime.InteropServices.InAttribute(true)]
-                            [System.Runtime.InteropServices.OutAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
+                            [System.Runtime.InteropServices.OutAttribute()]
                             ref LannezaDrawP.DPOINTAPI HitDPt);
         
         /// <summary>
@@ -231,11 +231,11 @@ namespace PrileRel {
         [System.Runtime.InteropServices.DispIdAttribute(1610809363)]
         [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.VariantBool)]
         bool IsOnSegments(
-                            [System.Runtime.InteropServices.InAttribute(true)]
-                            [System.Runtime.InteropServices.OutAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
+                            [System.Runtime.InteropServices.OutAttribute()]
                             ref float X, 
-                            [System.Runtime.InteropServices.InAttribute(true)]
-                            [System.Runtime.InteropServices.OutAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
+                            [System.Runtime.InteropServices.OutAttribute()]
                             ref float Y);
         
         /// <summary>
@@ -243,47 +243,47 @@ namespace PrileRel {
         /// </summary>
         [System.Runtime.InteropServices.DispIdAttribute(1610809364)]
         void MarkEdit(
-                        [System.Runtime.InteropServices.InAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
                         int hDC, 
-                        [System.Runtime.InteropServices.InAttribute(true)]
-                        [System.Runtime.InteropServices.OutAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
+                        [System.Runtime.InteropServices.OutAttribute()]
                         ref LannezaDrawP.POINTAPI PreDelta, 
-                        [System.Runtime.InteropServices.InAttribute(true)]
-                        [System.Runtime.InteropServices.OutAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
+                        [System.Runtime.InteropServices.OutAttribute()]
                         ref LannezaDrawP.POINTAPI Delta, 
-                        [System.Runtime.InteropServices.InAttribute(true)]
-                        [System.Runtime.InteropServices.OutAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
+                        [System.Runtime.InteropServices.OutAttribute()]
                         ref int Color, 
-                        [System.Runtime.InteropServices.InAttribute(true)]
-                        [System.Runtime.InteropServices.OutAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
+                        [System.Runtime.InteropServices.OutAttribute()]
                         [System.Runtime.InteropServices.OptionalAttribute()]
                         [System.Runtime.InteropServices.DefaultParameterValueAttribute(true)]
                         ref bool MarkHead);
         
         [System.Runtime.InteropServices.DispIdAttribute(1610809365)]
         void MarkShift(
-                        [System.Runtime.InteropServices.InAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
                         int hDC, 
-                        [System.Runtime.InteropServices.InAttribute(true)]
-                        [System.Runtime.InteropServices.OutAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
+                        [System.Runtime.InteropServices.OutAttribute()]
                         ref LannezaDrawP.DPOINTAPI ShiftValue);
         
         [System.Runtime.InteropServices.DispIdAttribute(1610809366)]
         void MarkRotate(
-                        [System.Runtime.InteropServices.InAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
                         int hDC, 
-                        [System.Runtime.InteropServices.InAttribute(true)]
-                        [System.Runtime.InteropServices.OutAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
+                        [System.Runtime.InteropServices.OutAttribute()]
                         ref LannezaDrawP.DPOINTAPI BasePoint, 
-                        [System.Runtime.InteropServices.InAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
                         double Angle);
         
         [System.Runtime.InteropServices.DispIdAttribute(1610809367)]
         void MarkScale(
-                        [System.Runtime.InteropServices.InAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
                         int hDC, 
-                        [System.Runtime.InteropServices.InAttribute(true)]
-                        [System.Runtime.InteropServices.OutAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
+                        [System.Runtime.InteropServices.OutAttribute()]
                         ref LannezaDrawP.DPOINTAPI Factor);
         
         /// <summary>
@@ -292,33 +292,33 @@ namespace PrileRel {
         /// </summary>
         [System.Runtime.InteropServices.DispIdAttribute(1610809368)]
         void MoveVertex(
-                        [System.Runtime.InteropServices.InAttribute(true)]
-                        [System.Runtime.InteropServices.OutAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
+                        [System.Runtime.InteropServices.OutAttribute()]
                         ref LannezaDrawP.DPOINTAPI NewDPt, 
-                        [System.Runtime.InteropServices.InAttribute(true)]
-                        [System.Runtime.InteropServices.OutAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
+                        [System.Runtime.InteropServices.OutAttribute()]
                         [System.Runtime.InteropServices.OptionalAttribute()]
                         [System.Runtime.InteropServices.DefaultParameterValueAttribute(true)]
                         ref bool Redraw);
         
         [System.Runtime.InteropServices.DispIdAttribute(1610809369)]
         void DeleteVertex(
-                            [System.Runtime.InteropServices.InAttribute(true)]
-                            [System.Runtime.InteropServices.OutAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
+                            [System.Runtime.InteropServices.OutAttribute()]
                             [System.Runtime.InteropServices.OptionalAttribute()]
                             [System.Runtime.InteropServices.DefaultParameterValueAttribute(true)]
                             ref bool Redraw);
         
         [System.Runtime.InteropServices.DispIdAttribute(1610809370)]
         void AddVertex(
-                        [System.Runtime.InteropServices.InAttribute(true)]
-                        [System.Runtime.InteropServices.OutAttribute(true)]
+                        [System.Runtime.InteropServices.InAttribute()]
+                        [System.Runtime.InteropServices.OutAttribute()]
                         ref LannezaDrawP.DPOINTAPI AddPt);
         
         [System.Runtime.InteropServices.DispIdAttribute(1610809371)]
         void GetBoundingBox(
-                            [System.Runtime.InteropServices.InAttribute(true)]
-                            [System.Runtime.InteropServices.OutAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
+                            [System.Runtime.InteropServices.OutAttribute()]
                             ref LannezaDrawP.DoubleRECT Box);
         
         /// <summary>
@@ -328,31 +328,31 @@ namespace PrileRel {
         [System.Runtime.InteropServices.DispIdAttribute(1610809373)]
         [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.VariantBool)]
         bool SnapHitVertex(
-                            [System.Runtime.InteropServices.InAttribute(true)]
-                            [System.Runtime.InteropServices.OutAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
+                            [System.Runtime.InteropServices.OutAttribute()]
                             ref LannezaDrawP.DPOINTAPI DPt, 
-                            [System.Runtime.InteropServices.InAttribute(true)]
-                            [System.Runtime.InteropServices.OutAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
+                            [System.Runtime.InteropServices.OutAttribute()]
                             ref LannezaDrawP.DefSnap SnapPt);
         
         [System.Runtime.InteropServices.DispIdAttribute(1610809374)]
         [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.VariantBool)]
         bool SnapHitMidPoint(
-                                [System.Runtime.InteropServices.InAttribute(true)]
-                                [System.Runtime.InteropServices.OutAttribute(true)]
+                                [System.Runtime.InteropServices.InAttribute()]
+                                [System.Runtime.InteropServices.OutAttribute()]
                                 ref LannezaDrawP.DPOINTAPI DPt, 
-                                [System.Runtime.InteropServices.InAttribute(true)]
-                                [System.Runtime.InteropServices.OutAttribute(true)]
+                                [System.Runtime.InteropServices.InAttribute()]
+                                [System.Runtime.InteropServices.OutAttribute()]
                                 ref LannezaDrawP.DefSnap SnapPt);
         
         [System.Runtime.InteropServices.DispIdAttribute(1610809375)]
         [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.VariantBool)]
         bool SnapHitNearPoint(
-                                [System.Runtime.InteropServices.InAttribute(true)]
-                                [System.Runtime.InteropServices.OutAttribute(true)]
+                                [System.Runtime.InteropServices.InAttribute()]
+                                [System.Runtime.InteropServices.OutAttribute()]
                                 ref LannezaDrawP.DPOINTAPI DPt, 
-                                [System.Runtime.InteropServices.InAttribute(true)]
-                                [System.Runtime.InteropServices.OutAttribute(true)]
+                                [System.Runtime.InteropServices.InAttribute()]
+                                [System.Runtime.InteropServices.OutAttribute()]
                                 ref LannezaDrawP.DefSnap SnapPt);
         
         /// <summary>
@@ -362,14 +362,14 @@ namespace PrileRel {
         [System.Runtime.InteropServices.DispIdAttribute(1610809376)]
         [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.VariantBool)]
         bool SnapHitOrthoPoint(
-                                [System.Runtime.InteropServices.InAttribute(true)]
-                                [System.Runtime.InteropServices.OutAttribute(true)]
+                                [System.Runtime.InteropServices.InAttribute()]
+                                [System.Runtime.InteropServices.OutAttribute()]
                                 ref LannezaDrawP.DPOINTAPI DPt, 
-                                [System.Runtime.InteropServices.InAttribute(true)]
-                                [System.Runtime.InteropServices.OutAttribute(true)]
+                                [System.Runtime.InteropServices.InAttribute()]
+                                [System.Runtime.InteropServices.OutAttribute()]
                                 ref LannezaDrawP.DPOINTAPI DPt0, 
-                                [System.Runtime.InteropServices.InAttribute(true)]
-                                [System.Runtime.InteropServices.OutAttribute(true)]
+                                [System.Runtime.InteropServices.InAttribute()]
+                                [System.Runtime.InteropServices.OutAttribute()]
                                 ref LannezaDrawP.DefSnap SnapPt);
         
         /// <summary>
@@ -379,12 +379,12 @@ namespace PrileRel {
         [System.Runtime.InteropServices.DispIdAttribute(1610809377)]
         [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.VariantBool)]
         bool SearchObjectEx(
-                            [System.Runtime.InteropServices.InAttribute(true)]
-                            [System.Runtime.InteropServices.OutAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
+                            [System.Runtime.InteropServices.OutAttribute()]
                             [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
                             ref FMEOBJECTSLib.FMEOFeature QueryFeature, 
-                            [System.Runtime.InteropServices.InAttribute(true)]
-                            [System.Runtime.InteropServices.OutAttribute(true)]
+                            [System.Runtime.InteropServices.InAttribute()]
+                            [System.Runtime.InteropServices.OutAttribute()]
                             [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
                             ref FMEOBJECTSLib.FMEOPipeline CliperPipeline);
     }

@@ -11,7 +11,7 @@ namespace PrileRel {
     [System.Runtime.InteropServices.GuidAttribute("B2B90064-C873-451A-8F46-87487CCE5B79")]
     [System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsDual)]
     [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(256)))]
-    public interface _Donuts {
+    public interface _Donuts : System.Collections.IEnumerable {
         
         /// <summary>
         /// sKey is an optional BSTR passed by reference, so the COM side may write a key back into
@@ -20,11 +20,11 @@ namespace PrileRel {
         [System.Runtime.InteropServices.DispIdAttribute(1610809345)]
         [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
         PrileRel.Donut Add(
-                    [System.Runtime.InteropServices.InAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
                     [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
                     FMEOBJECTSLib.FMEOFeature feature, 
-                    [System.Runtime.InteropServices.InAttribute(true)]
-                    [System.Runtime.InteropServices.OutAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
+                    [System.Runtime.InteropServices.OutAttribute()]
                     [System.Runtime.InteropServices.OptionalAttribute()]
                     [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)]
                     ref string sKey);
@@ -35,8 +35,8 @@ namespace PrileRel {
         /// </summary>
         [System.Runtime.InteropServices.DispIdAttribute(1610809346)]
         void Remove(
-                    [System.Runtime.InteropServices.InAttribute(true)]
-                    [System.Runtime.InteropServices.OutAttribute(true)]
+                    [System.Runtime.InteropServices.InAttribute()]
+                    [System.Runtime.InteropServices.OutAttribute()]
                     [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Struct)]
                     ref object vntIndexKey);
         
@@ -48,6 +48,6 @@ namespace PrileRel {
         [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(64)))]
         [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMa" +
             "rshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
-        System.Collections.IEnumerator GetEnumerator();
+        new System.Collections.IEnumerator GetEnumerator();
     }
 }

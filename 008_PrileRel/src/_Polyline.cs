@@ -1,7 +1,6 @@
 namespace PrileRel
 {
     using LannezaDrawP;
-    using stdole;
     using System;
     using System.Runtime.CompilerServices;
     using System.Runtime.InteropServices;

@@ -1,4 +1,3 @@
-using LannezaAdo;
 using LannezaDrawP;
 using Scripting;
 using System;

@@ -1413,8 +1413,32 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 	/// not run a second time during garbage collection.
 	/// </summary>
 	public void Dispose() {
-		Finalize();
+		Unadvise();
 		GC.SuppressFinalize(this);
+	}
+
+	/// <summary>
+	/// The finalization cleanup: disconnects every sink still subscribed and releases the
+	/// connection point.
+	/// </summary>
+	private void Unadvise() {
+		System.Threading.Monitor.Enter(this);
+		try {
+			if (m_ConnectionPoint != null) {
+				foreach (PrileRel.__Map_SinkHelper pSinkHelper in m_aEventSinkHelpers) {
+					m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
+				}
+				System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+				m_ConnectionPoint = null;
+				m_aEventSinkHelpers = null;
+			}
+		} finally {
+			System.Threading.Monitor.Exit(this);
+		}
+	}
+
+	~__Map_EventProvider() {
+		Unadvise();
 	}
 	}
 }

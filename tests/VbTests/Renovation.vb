@@ -22,19 +22,33 @@ Public Class Renovation
     End Sub
 
     Public Function Run(ByVal arguments As String, Optional ByVal untilTitle As String = Nothing, Optional ByVal seconds As Integer = 60) As Renovation
-        Dim start As New ProcessStartInfo("mono", "renovation.exe " & arguments) With {.WorkingDirectory = Folder, .UseShellExecute = False}
+        Dim start As New ProcessStartInfo("mono", "renovation.exe " & arguments) With {.WorkingDirectory = Folder, .UseShellExecute = False, .RedirectStandardError = True}
         start.EnvironmentVariables("PATH") = Path.GetFullPath(Path.Combine(Bin, "../../../../../stubs/explorer")) & ":" & Environment.GetEnvironmentVariable("PATH")
         If ProxyPort <> 0 Then start.EnvironmentVariables("http_proxy") = "http://127.0.0.1:" & ProxyPort
-        Using p As Process = Process.Start(start)
-            Dim until As Date = Date.Now.AddSeconds(seconds)
-            Do
-                Exited = p.WaitForExit(500)
-                For Each name As String In WindowNames()
-                    If Not Windows.Contains(name) Then Windows.Add(name)
-                Next
-            Loop Until Exited OrElse Date.Now > until OrElse (untilTitle IsNot Nothing AndAlso Windows.Contains(untilTitle))
-            If Not Exited Then p.Kill() : p.WaitForExit()
-        End Using
+        For attempt As Integer = 1 To 3
+            Dim errors As New Text.StringBuilder
+            Using p As Process = Process.Start(start)
+                AddHandler p.ErrorDataReceived, Sub(sender, e)
+                                                    SyncLock errors
+                                                        errors.AppendLine(e.Data)
+                                                    End SyncLock
+                                                End Sub
+                p.BeginErrorReadLine()
+                Dim until As Date = Date.Now.AddSeconds(seconds)
+                Do
+                    Exited = p.WaitForExit(500)
+                    For Each name As String In WindowNames()
+                        If Not Windows.Contains(name) Then Windows.Add(name)
+                    Next
+                Loop Until Exited OrElse Date.Now > until OrElse (untilTitle IsNot Nothing AndAlso Windows.Contains(untilTitle))
+                If Not Exited Then p.Kill()
+                p.WaitForExit()
+            End Using
+            ' Xvfb now and then refuses a new client; such a start is tried again.
+            SyncLock errors
+                If Not errors.ToString().Contains("Could not open display") Then Exit For
+            End SyncLock
+        Next
         Return Me
     End Function
 
