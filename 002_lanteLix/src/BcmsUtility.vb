@@ -1,4 +1,4 @@
-Imports JackieDrawP
+Imports LannezaDrawP
 Imports System.Text
 Imports PrileRel
 Imports System.Windows.Forms
@@ -490,20 +490,20 @@ Public Class BcmsUtility
     End Function
 
 
-    Public Shared Function getObject(ByRef srcMap As Map, ByVal se As JackieDrawP.SearchEntityStruct) As MajorObject
+    Public Shared Function getObject(ByRef srcMap As Map, ByVal se As LannezaDrawP.SearchEntityStruct) As MajorObject
         ' Waits while the map is busy, pumping window messages so it can finish before it is
         ' queried.
         While srcMap.OnProgress
             Application.DoEvents()
         End While
         Dim bb As Boolean = False
-        Dim selm As JackieDrawP.SearchEntityStruct = se
-        Dim objectType As JackieDrawP.ObjectTypeDefine
+        Dim selm As LannezaDrawP.SearchEntityStruct = se
+        Dim objectType As LannezaDrawP.ObjectTypeDefine
         Dim objectID As String
         Dim mjobj As MajorObject = New MajorObject
-        Dim pts() As JackieDrawP.IOPointStruct = {}
-        Dim attrs() As JackieDrawP.IOAttrStruct = {}
-        objectType = JackieDrawP.ObjectTypeDefine.ftNull
+        Dim pts() As LannezaDrawP.IOPointStruct = {}
+        Dim attrs() As LannezaDrawP.IOAttrStruct = {}
+        objectType = LannezaDrawP.ObjectTypeDefine.ftNull
         ' The object ID that GetObjectNet fills is not used; objectID and layerName come from se.
         bb = srcMap.IOGateway.GetObjectNet(selm, objectType, pts, attrs, objectID, Nothing, Nothing)
         If bb Then

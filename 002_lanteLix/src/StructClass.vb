@@ -1,4 +1,4 @@
-Imports JackieDrawP
+Imports LannezaDrawP
 ''' <summary>
 ''' Sorts permit locations. The key is index_key, or failing that a key derived from label.
 ''' CompareTo reverses the usual order, so List.Sort gives descending order.

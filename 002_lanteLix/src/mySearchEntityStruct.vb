@@ -1,4 +1,4 @@
-Imports JackieDrawP
+Imports LannezaDrawP
 
 ''' <summary>
 ''' Plain holder for one search hit; setters store values unchecked, so callers own validation.
@@ -10,7 +10,7 @@ Public Class mySearchEntityStruct
     ''' </summary>
     Private FLayerName As String = ""   '標示圖層名稱組引數 
     Private FObjectid As String = ""           '標示案件編號組引數
-    Private FRefPoint As JackieDrawP.DPOINTAPI  '標示中心點      
+    Private FRefPoint As LannezaDrawP.DPOINTAPI  '標示中心點      
     Private FTableName As String = ""      '標示資料表
     ''' <summary>
     ''' Now is read once per instance at construction, in local time, so each hit carries its
@@ -45,11 +45,11 @@ Public Class mySearchEntityStruct
         End Set
     End Property
 
-    Public Property RefPoint() As JackieDrawP.DPOINTAPI
+    Public Property RefPoint() As LannezaDrawP.DPOINTAPI
         Get
             Return FRefPoint
         End Get
-        Set(ByVal value As JackieDrawP.DPOINTAPI)
+        Set(ByVal value As LannezaDrawP.DPOINTAPI)
             FRefPoint = value
         End Set
     End Property

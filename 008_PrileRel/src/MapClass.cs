@@ -135,6 +135,10 @@ namespace PrileRel
         [return: MarshalAs(UnmanagedType.Interface)]
         public virtual extern IOGateway CreateIOGateway();
 
+        public virtual extern IOGateway IOGateway { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+
+        public virtual extern bool OnProgress { [MethodImpl(MethodImplOptions.InternalCall)] get; }
+
         /// <summary>
         /// All four Collections are by ref interface pointers. The component may fill or replace
         /// them, so read results from the variables after the call.

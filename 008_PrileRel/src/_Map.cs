@@ -164,6 +164,13 @@ namespace PrileRel
 		IOGateway CreateIOGateway();
 
 		/// <summary>
+		/// The map's gateway, and whether the map is still busy drawing or loading; lanteLix reads
+		/// both as properties.
+		/// </summary>
+		IOGateway IOGateway { [return: MarshalAs(UnmanagedType.Interface)] get; }
+		bool OnProgress { get; }
+
+		/// <summary>
 		/// The four collections are in/out. The component can fill NewCodes and both lookup
 		/// collections, so pass live collection instances rather than expecting new ones to be
 		/// created.

@@ -1,7 +1,7 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Starts renovation.exe as a user does, in a folder of its own, and watches the display's
+''' Starts renovation.exe (or another of the programs) as a user does, in a folder of its own, and watches the display's
 ''' top-level windows until the program exits or a window with the awaited title shows; then the
 ''' program is ended, so no modal box keeps a test waiting. A box without a title is seen as "".
 ''' </summary>
@@ -11,6 +11,7 @@ Public Class Renovation
     Public ReadOnly Windows As New List(Of String)
     Public Exited As Boolean
     Public ProxyPort As Integer
+    Public Program As String = "renovation.exe"
 
     Public Sub New()
         Folder = Path.Combine(Path.GetTempPath(), "renovation-" & Guid.NewGuid().ToString("N"))
@@ -22,7 +23,7 @@ Public Class Renovation
     End Sub
 
     Public Function Run(ByVal arguments As String, Optional ByVal untilTitle As String = Nothing, Optional ByVal seconds As Integer = 60) As Renovation
-        Dim start As New ProcessStartInfo("mono", "renovation.exe " & arguments) With {.WorkingDirectory = Folder, .UseShellExecute = False, .RedirectStandardError = True}
+        Dim start As New ProcessStartInfo("mono", Program & " " & arguments) With {.WorkingDirectory = Folder, .UseShellExecute = False, .RedirectStandardError = True}
         start.EnvironmentVariables("PATH") = Path.GetFullPath(Path.Combine(Bin, "../../../../../stubs/explorer")) & ":" & Environment.GetEnvironmentVariable("PATH")
         If ProxyPort <> 0 Then start.EnvironmentVariables("http_proxy") = "http://127.0.0.1:" & ProxyPort
         For attempt As Integer = 1 To 3
