@@ -48,21 +48,23 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub TypeE1RendersApplicantFloorsAndMemo()
+    Public Sub TypeE1RendersApplicantFloorsAndMemoWithLookedUpCodes()
         Dim run = New Renovation().WithBuildMdb().Run(A0 & "TYPE=E1")
         Dim text = run.PngText("i80print/renovation_i80_C21_1_E1.0.png")
         Assert.Contains("BMSP01_CNAME: 王大明", text)
         Assert.Contains("BMSSTAIR_USAGE_CODE1_DESC: 辦公室2", text)
         Assert.Contains("DESE: 本案備註", text)
+        Assert.Contains("BMSP01_O_ADDR: 400臺中市中區中區民權路5巷12-1號地下2層", text)
+        Assert.Contains("BMSLAN_DIST_DESC: 臺中市中區大墩段45-3地號", text)
+        Assert.Contains("BMSP02_COM_ID_WORD_DESC: 台中市建字第A123-2號", text)
+        Assert.Contains("BMSP02_COM_ZIP_DESC: 臺中市中區", text)
+        Assert.Contains("BMSBASE_USE_CATEGORY_CODE1: 辦公室", text)
     End Sub
 
-    <Theory>
-    <InlineData("I40_17", "FLOOR_ALL: 地上 12 層 地下 3 層 1 幢 2 棟 48 戶")>
-    <InlineData("I40_18", "BOSS: 張老闆")>
-    Public Sub I40TypesRenderTheirReports(ByVal type As String, ByVal expected As String)
-        Dim run = New Renovation().WithBuildMdb().Run("PAS=I40 INDEX_KEY=I80TEST001 TYPE=" & type)
-        Dim text = run.PngText("i80print/renovation_" & type & ".0.png")
-        Assert.Contains(expected, text)
+    <Fact>
+    Public Sub I40_18RendersSupervisorAndBuilderTables()
+        Dim text = New Renovation().WithBuildMdb().Run("PAS=I40 INDEX_KEY=I80TEST001 TYPE=I40_18").PngText("i80print/renovation_I40_18.0.png")
+        Assert.Contains("BOSS: 張老闆", text)
         Assert.Contains("BMSP01_CNAME: 王大明", text)
     End Sub
 

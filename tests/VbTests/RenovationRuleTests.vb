@@ -27,7 +27,7 @@ Public Class RenovationRuleTests
     End Sub
 
     <Fact>
-    Public Sub I40FloorTableEndsInATotalOfRoundedValuesAndLooksUpCodes()
+    Public Sub I40_17RendersTheFloorTableEndingInATotalOfRoundedValuesAndLooksUpCodes()
         Dim text = New Renovation().WithBuildMdb().Run("PAS=I40 INDEX_KEY=I80TEST001 TYPE=I40_17").PngText("i80print/renovation_I40_17.0.png")
         Assert.Contains("BMSSTAIR_STORY_CODE: 地上一層", text)
         Assert.Contains("BMSSTAIR_STORY_AREA: 100" & vbLf, text)
@@ -37,16 +37,8 @@ Public Class RenovationRuleTests
         Assert.Contains("USE_CATEGORY_CODE1_DESC: 辦公服務類    " & vbLf, text)
         Assert.Contains("BUILDING_KIND1_DESC: 鋼筋混凝土造", text)
         Assert.Contains("PUBLIC_CODE: 供公眾使用", text)
-    End Sub
-
-    <Fact>
-    Public Sub E1LooksUpZoneSectionWordAndUseCodes()
-        Dim text = New Renovation().WithBuildMdb().Run("PAS=I80 INDEX_KEY=I80TEST001 TYPE=E1").PngText("i80print/renovation_i80_C21_1_E1.0.png")
-        Assert.Contains("BMSP01_O_ADDR: 400臺中市中區中區民權路5巷12-1號地下2層", text)
-        Assert.Contains("BMSLAN_DIST_DESC: 臺中市中區大墩段45-3地號", text)
-        Assert.Contains("BMSP02_COM_ID_WORD_DESC: 台中市建字第A123-2號", text)
-        Assert.Contains("BMSP02_COM_ZIP_DESC: 臺中市中區", text)
-        Assert.Contains("BMSBASE_USE_CATEGORY_CODE1: 辦公室", text)
+        Assert.Contains("FLOOR_ALL: 地上 12 層 地下 3 層 1 幢 2 棟 48 戶", text)
+        Assert.Contains("BMSP01_CNAME: 王大明", text)
     End Sub
 
     <Fact>
