@@ -13,6 +13,15 @@ Public Class Renovation
     Public ProxyPort As Integer
     Public Program As String = "renovation.exe"
 
+    ''' <summary>
+    ''' The tests that use forms in this process get their display before any program is started
+    ''' and ended, while Xvfb is least busy.
+    ''' </summary>
+    Shared Sub New()
+        Using New Control()
+        End Using
+    End Sub
+
     Public Sub New()
         Folder = Path.Combine(Path.GetTempPath(), "renovation-" & Guid.NewGuid().ToString("N"))
         For Each f As String In Directory.GetFiles(Bin, "*", SearchOption.AllDirectories)
