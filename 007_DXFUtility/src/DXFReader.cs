@@ -120,7 +120,18 @@ namespace DXFUtility
             return FDXFDC;
         }
 
-        private DXFEntity chEntityLayer(DXFEntity src, String target) { return src; }
+        private DXFEntity chEntityLayer(DXFEntity src, String target)
+        {
+            int i = 0;
+            String[] ss = src.src.ToString().Split('\r');
+            foreach (String s in ss)
+            {
+                i++;
+                if (s.Equals("  8")) { ss[i] = target; break; }
+            }
+            src.src = new StringBuilder(String.Join("\r", ss));
+            return src;
+        }
 
         public DXFDocument moveTextToMemo(DXFDocument src)
         {
@@ -133,7 +144,7 @@ namespace DXFUtility
             }
             foreach (DXFEntity e in src.Entities)
             {
-
+                if (!sLayerName.Equals("") && (e.objectType.Trim().Equals("TEXT") || e.objectType.Trim().Equals("MTEXT"))) chEntityLayer(e, sLayerName);
             }
             return src;
         }

@@ -46,4 +46,15 @@ public class DXFReaderTests
         Assert.Contains("ENDBLK", doc.Blocks[1].src.ToString());
         Assert.DoesNotContain("ENDSEC", doc.Blocks[1].src.ToString());
     }
+
+    [Fact]
+    public void MoveTextToMemoPutsTextsOnTheMemoLayerOnlyWhenOneExists()
+    {
+        string path = Path.Combine("data", "memo.dxf");
+        DXFDocument doc = new DXFReader().moveTextToMemo(new DXFReader().Read(path));
+        Assert.Equal(new[] { "MEMO", "MEMO", "0" }, doc.Entities.Select(e => e.layer));
+        string noMemo = File.ReadAllText(path).Replace("\r\n", "\n").Replace("  0\nLAYER\n  2\nMEMO\n", "");
+        doc = new DXFReader().moveTextToMemo(ReadText(noMemo));
+        Assert.Equal(new[] { "0", "0", "0" }, doc.Entities.Select(e => e.layer));
+    }
 }
