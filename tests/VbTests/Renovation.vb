@@ -13,15 +13,6 @@ Public Class Renovation
     Public ProxyPort As Integer
     Public Program As String = "renovation.exe"
 
-    ''' <summary>
-    ''' The tests that use forms in this process get their display before any program is started
-    ''' and ended, while Xvfb is least busy.
-    ''' </summary>
-    Shared Sub New()
-        Using New Control()
-        End Using
-    End Sub
-
     Public Sub New()
         Folder = Path.Combine(Path.GetTempPath(), "renovation-" & Guid.NewGuid().ToString("N"))
         For Each f As String In Directory.GetFiles(Bin, "*", SearchOption.AllDirectories)
@@ -32,33 +23,20 @@ Public Class Renovation
     End Sub
 
     Public Function Run(ByVal arguments As String, Optional ByVal untilTitle As String = Nothing, Optional ByVal seconds As Integer = 60) As Renovation
-        Dim start As New ProcessStartInfo("mono", Program & " " & arguments) With {.WorkingDirectory = Folder, .UseShellExecute = False, .RedirectStandardError = True}
+        Dim start As New ProcessStartInfo("mono", Program & " " & arguments) With {.WorkingDirectory = Folder, .UseShellExecute = False}
         start.EnvironmentVariables("PATH") = Path.GetFullPath(Path.Combine(Bin, "../../../../../stubs/explorer")) & ":" & Environment.GetEnvironmentVariable("PATH")
         If ProxyPort <> 0 Then start.EnvironmentVariables("http_proxy") = "http://127.0.0.1:" & ProxyPort
-        For attempt As Integer = 1 To 3
-            Dim errors As New Text.StringBuilder
-            Using p As Process = Process.Start(start)
-                AddHandler p.ErrorDataReceived, Sub(sender, e)
-                                                    SyncLock errors
-                                                        errors.AppendLine(e.Data)
-                                                    End SyncLock
-                                                End Sub
-                p.BeginErrorReadLine()
-                Dim until As Date = Date.Now.AddSeconds(seconds)
-                Do
-                    Exited = p.WaitForExit(500)
-                    For Each name As String In WindowNames()
-                        If Not Windows.Contains(name) Then Windows.Add(name)
-                    Next
-                Loop Until Exited OrElse Date.Now > until OrElse (untilTitle IsNot Nothing AndAlso Windows.Contains(untilTitle))
-                If Not Exited Then p.Kill()
-                p.WaitForExit()
-            End Using
-            ' Xvfb now and then refuses a new client; such a start is tried again.
-            SyncLock errors
-                If Not errors.ToString().Contains("Could not open display") Then Exit For
-            End SyncLock
-        Next
+        Using p As Process = Process.Start(start)
+            Dim until As Date = Date.Now.AddSeconds(seconds)
+            Do
+                Exited = p.WaitForExit(500)
+                For Each name As String In WindowNames()
+                    If Not Windows.Contains(name) Then Windows.Add(name)
+                Next
+            Loop Until Exited OrElse Date.Now > until OrElse (untilTitle IsNot Nothing AndAlso Windows.Contains(untilTitle))
+            If Not Exited Then p.Kill()
+            p.WaitForExit()
+        End Using
         Return Me
     End Function
 
