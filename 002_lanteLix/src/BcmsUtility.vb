@@ -24,7 +24,7 @@ Public Class BcmsUtility
 
     ''' <summary>
     ''' Returns the bounding rectangle of the points. Left and Bottom are the smallest X and Y;
-    ''' Right and Top are the largest. An empty array returns a default DoubleRECT.
+    ''' Right and Top are the largest. An array with no point left in returns a default DoubleRECT.
     ''' </summary>
     Public Shared Function getRectByPts(ByRef pts() As IOPointStruct) As DoubleRECT
         Dim pList As List(Of IOPointStruct) = New List(Of IOPointStruct)
@@ -51,7 +51,7 @@ Public Class BcmsUtility
         Array.Sort(Xs)
         Array.Sort(YS)
         Dim rect As DoubleRECT = New DoubleRECT
-        If pts.Length <> 0 Then
+        If pList.Count <> 0 Then
             rect.Left = Xs(0)
             rect.Right = Xs(UBound(Xs))
             rect.Bottom = YS(0)

@@ -31,6 +31,8 @@ Public Class LanteLixTests
         Assert.Equal({2.0, 8.0, 5.0, 1.0}, {rect.Left, rect.Top, rect.Right, rect.Bottom})
         Dim none = BcmsUtility.getRectByPts(New IOPointStruct() {})
         Assert.Equal({0.0, 0.0}, {none.Left, none.Right})
+        Dim skipped = BcmsUtility.getRectByPts({pts(1)})
+        Assert.Equal({0.0, 0.0}, {skipped.Left, skipped.Right})
     End Sub
 
     <Fact>
