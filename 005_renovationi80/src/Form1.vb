@@ -261,6 +261,7 @@ Public Class frmPccI80
             MyTable.TableName = "BMSBLD_i80_A0"
             Return MyTable
         Catch ex As Exception
+            connectionA1.Close()
             MessageBox.Show("發生 BMSBLD 錯誤訊息 : " & ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Function
@@ -1180,6 +1181,7 @@ Public Class frmPccI80
             connection0.Close()
             dataAdapter.Dispose()
         Catch exception As Exception
+            connection0.Close()
             MessageBox.Show(exception.Message.ToString())
         End Try
         Return back_Text
@@ -1214,6 +1216,7 @@ Public Class frmPccI80
             connection0.Close()
             dataAdapter.Dispose()
         Catch exception As Exception
+            connection0.Close()
             MessageBox.Show(exception.Message.ToString())
         End Try
         Return back_Text
@@ -1304,6 +1307,7 @@ Public Class frmPccI80
             MyTable.TableName = "BMSP01_i80_C21_1_E1"
             Return MyTable
         Catch ex As Exception
+            connectionA1.Close()
             MessageBox.Show("發生 BMSP01_i80_C21_1_E1 錯誤訊息 : " & ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Function
@@ -1497,7 +1501,7 @@ Public Class frmPccI80
                 ' "123" and COM_ID_NO1 "2" give "X字第A123-2號". Unlike COM_ID in
                 ' SetJOSNDataGrid_BMSBLD, the number is not zero-padded.
                 If dataRowAdapter("COM_ID_NO1").ToString.Equals("") Then
-                    fsetBMSP0102Data.FBMSP02_COM_ID_WORD_DESC = fsetBMSP0102Data.FBMSP02_COM_ID_WORD_DESC & "字第" & dataRowAdapter("COM_ID_AREA").ToString & dataRowAdapter("COM_ID_NO").ToString
+                    fsetBMSP0102Data.FBMSP02_COM_ID_WORD_DESC = fsetBMSP0102Data.FBMSP02_COM_ID_WORD_DESC & "字第" & dataRowAdapter("COM_ID_AREA").ToString & dataRowAdapter("COM_ID_NO").ToString & "號"
                 Else
                     fsetBMSP0102Data.FBMSP02_COM_ID_WORD_DESC = fsetBMSP0102Data.FBMSP02_COM_ID_WORD_DESC & "字第" & dataRowAdapter("COM_ID_AREA").ToString & dataRowAdapter("COM_ID_NO").ToString & "-" & dataRowAdapter("COM_ID_NO1").ToString & "號"
 
@@ -1611,7 +1615,7 @@ Public Class frmPccI80
             '特殊處理case : 解決弄被顯示成衖 
             Dim s_split() As String = s_ADD4.Split("弄")
             Dim s_split1() As String = s_ADD4.Split("衖")
-            If Not s_split.Length = 0 Or Not s_split1.Length = 0 Then
+            If s_split.Length > 1 Or s_split1.Length > 1 Then
                 s_ADD = s_ADD & s_ADD4
             Else
                 s_ADD = s_ADD & s_ADD4 & "弄"
@@ -1659,7 +1663,7 @@ Public Class frmPccI80
         End If
         If Not s_ADD8 = "" Then
             Dim s_split() As String = s_ADD8.Split("附")
-            If s_ADD8.Length = 0 Then
+            If s_split.Length = 1 Then
                 s_ADD = s_ADD & s_ADD8 & "室"
             Else
                 s_ADD = s_ADD & s_ADD8
@@ -1757,6 +1761,7 @@ Public Class frmPccI80
             MyTable.TableName = "BMSSTAIR_i80_C21_1_E1"
             Return MyTable
         Catch ex As Exception
+            connectionA1.Close()
             MessageBox.Show("發生 BMSSTAIR_C21_1_E1 錯誤訊息 : " & ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Function
@@ -1898,6 +1903,9 @@ Public Class frmPccI80
                              , fsetBMSSTAIRData.FBMSSTAIR_STORY_AREA _
                              , fsetBMSSTAIRData.FBMSSTAIR_USAGE_CODE1_DESC _
                              , fsetBMSSTAIRData.FBMSSTAIR_USAGE_CODE1 _
+                             , fsetBMSSTAIRData.BMSSTAIR_STORY_CODE_TEAR _
+                             , fsetBMSSTAIRData.BMSSTAIR_STORY_HEIGHT_TEAR _
+                             , fsetBMSSTAIRData.BMSSTAIR_STORY_AREA_TEAR _
                              )
         Next
         connectionA1.Close()
@@ -2076,6 +2084,7 @@ Public Class frmPccI80
             MyTable.TableName = "BMSP01_I40_17"
             Return MyTable
         Catch ex As Exception
+            connectionA1.Close()
             MessageBox.Show("發生 BMSP01_I40_17 錯誤訊息 : " & ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Function
@@ -2737,6 +2746,7 @@ Public Class frmPccI80
                 ' HSSFWorkbook reads only the binary .xls format. An .xlsx source would need the
                 ' XSSF classes of NPOI.
                 Dim ExcelWorkBook As New NPOI.HSSF.UserModel.HSSFWorkbook(fx) '新版本使用方式 
+                fx.Close()
 
                 '取PrintTableWork
                 PrintTableWork = PrintWork(1)
@@ -2757,11 +2767,10 @@ Public Class frmPccI80
 
                 ' FileMode.Create overwrites any earlier NewExcel_i80.xls. The i80pdf folder must
                 ' already exist, since only the report paths create it.
-                Dim fx1 As New System.IO.FileStream(SystemPath & "\i80pdf\NewExcel_i80.xls", System.IO.FileMode.Create)
-                ExcelWorkBook.Write(fx1)
+                Using fx1 As New System.IO.FileStream(SystemPath & "\i80pdf\NewExcel_i80.xls", System.IO.FileMode.Create)
+                    ExcelWorkBook.Write(fx1)
+                End Using
                 ExcelWorkBook = Nothing
-                fx1.Close()
-                fx.Close()
                 MsgBox("執行完成!")
                 Me.Close()
             End If

@@ -8,8 +8,8 @@ Public Class RenovationRuleTests
     <Theory>
     <InlineData("C", "R路", "5", "", "12", "1", "", "B2", "", "", "CR路5巷12-1號地下2層")>
     <InlineData("", "R路", "", "", "12", "", "2", "5", "", "", "R路12號之2, 5樓")>
-    <InlineData("", "R路", "", "", "", "1", "", "", "", "", "R路")>
-    <InlineData("", "R路", "", "", "8", "", "", "", "3", "A", "R路8號之3, A")>
+    <InlineData("", "R路", "", "2衖", "", "1", "", "", "", "附1", "R路2衖附1")>
+    <InlineData("", "R路", "", "3", "8", "", "", "", "3", "A", "R路3弄8號之3, A室")>
     Public Sub CombAddrJoinsTheAddressParts(a1 As String, a2 As String, a3 As String, a4 As String, a5 As String, a6 As String, a6_1 As String, a7 As String, a7_1 As String, a8 As String, expected As String)
         Using form As New renovation_i80.frmPccI80
             Assert.Equal(expected, form.combAddr(a1, a2, a3, a4, a5, a6, a6_1, a7, a7_1, a8, ""))
