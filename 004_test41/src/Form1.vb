@@ -103,14 +103,15 @@ Public Class frmPccI80_2
     ''' <param name="sMO1"></param>
     ''' <remarks></remarks>
     Private Sub Get_A012_NAME(ByVal sMO As String, ByRef sMO1 As String)
-        ' Only "Y" and "N" are handled. Any other value, including Nothing, leaves sMO1 as it was
-        ' on entry.
+        ' Only "Y" and "N" mark a box. Any other value, including Nothing, clears sMO1.
         If sMO = "Y" Then
             ' Three spaces separate the two boxes, giving 2 + 3 + 2 = 7 characters, within the
             ' 10-character limit of the R and C columns.
             sMO1 = "■是" & ChrW(32) & ChrW(32) & ChrW(32) & "□否"
         ElseIf sMO = "N" Then
             sMO1 = "□是" & ChrW(32) & ChrW(32) & ChrW(32) & "■否"
+        Else
+            sMO1 = ""
         End If
     End Sub
 
@@ -143,9 +144,9 @@ Public Class frmPccI80_2
 
         Try
             ' PrintWork does not read its argument. If PrintWork fails, it shows its own message
-            ' and returns Nothing; Tables.Add then throws, so a second message appears and the
-            ' form stays open.
+            ' and returns Nothing, and the form stays open.
             PrintTableWork = PrintWork(PrintDataGridView)
+            If PrintTableWork Is Nothing Then Exit Sub
             Dim PrintDs As DataSet = New DataSet
             PrintDs.Tables.Add(PrintTableWork)
 
@@ -732,6 +733,7 @@ Public Class frmPccI80_2
             ' parses.
             Path = Path + RowValue '累加
         End While
+        srReader.Close()
 
         '反序例化
         Dim sA011 As String = ""

@@ -35,6 +35,7 @@ Public Class JobTests
         Dim text = run.PngText("sampleSelfTest.png")
         Assert.Contains("P01_NAME: 張三", text)
         Assert.Contains("CODE392: T113000456", text)
+        Assert.Contains("C2: " & vbLf, text)
     End Sub
 
     <Fact>
