@@ -85,14 +85,16 @@ Public Class frmPccI30
         End If
     End Sub
     ''' <summary>
-    ''' For values other than "Y" or "N", sMO1 keeps its previous value. Callers reuse sCODE_Y, so
-    ''' that value carries over from the prior call.
+    ''' For values other than "Y" or "N", sMO1 is cleared, so no box from the prior call carries
+    ''' over in the reused sCODE_Y.
     ''' </summary>
     Private Sub Get_C(ByVal sMO As String, ByRef sMO1 As String)
         If sMO = "Y" Then
             sMO1 = "■"
         ElseIf sMO = "N" Then
             sMO1 = "□"
+        Else
+            sMO1 = ""
         End If
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -105,9 +107,11 @@ Public Class frmPccI30
             ' template keeps its placeholders for the next run.
             Dim fs As New FileStream(SystemPath + "\FSRP\新北市建造執照掛號自主檢查表.xls", FileMode.Open, FileAccess.Read)
             Dim hssfwb As New HSSFWorkbook(fs)
+            fs.Close()
             Dim intCols As Integer
             Dim Sheet As HSSFSheet  ''sheet
             PrintTableWork = PrintWork(1)
+            If PrintTableWork Is Nothing Then Exit Sub
             ' The table always holds exactly one row, so every sheet is filled from row 0.
             objDataRow = PrintTableWork.Rows(0)  ''每一筆資料對應一個frx
             ' Every sheet in the workbook is merged with the same row.
@@ -116,11 +120,10 @@ Public Class frmPccI30
                 Call MergeSheetData(Sheet, objDataRow)
             Next
             ' FileMode.Create overwrites the previous output file.
-            Dim filefs As New FileStream(SystemPath + "\i30pdf\NewExcel_i30.xls", FileMode.Create)   ''宣告檔案建制
-            hssfwb.Write(filefs)   ''輸出到xls(必須與filefs同一個路徑與檔案名稱)
+            Using filefs As New FileStream(SystemPath + "\i30pdf\NewExcel_i30.xls", FileMode.Create)   ''宣告檔案建制
+                hssfwb.Write(filefs)   ''輸出到xls(必須與filefs同一個路徑與檔案名稱)
+            End Using
             hssfwb = Nothing
-            filefs.Close()
-            fs.Close()
 
             MsgBox("執行完成!")
 
@@ -168,8 +171,7 @@ Public Class frmPccI30
     End Sub
 
     ''' <summary>
-    ''' After any exception the message is shown and Nothing is returned. Callers then use the
-    ''' result without checking it.
+    ''' After any exception the message is shown and Nothing is returned, and the caller stops.
     ''' </summary>
     Public Function PrintWork(ByRef sPageNo As Integer) As DataTable
         Try
@@ -229,6 +231,7 @@ Public Class frmPccI30
                 ' glued to it, and line breaks never act as delimiters.
                 allArgs = allArgs + objStreamReader.ReadLine()
             Loop
+            objStreamReader.Close()
 
             ' This folder must exist before either button handler writes its output into it.
             dirpath = SystemPath & "\i30pdf"
@@ -268,6 +271,7 @@ Public Class frmPccI30
             ' table from the D file. Passing an Integer, as Button1_Click does, builds the
             ' three-column table instead.
             Me.PrintTableWork = Me.PrintWork(Me.PrintDataGridView)
+            If PrintTableWork Is Nothing Then Exit Sub
             Dim datasource As New DataSet
             datasource.Tables.Add(PrintTableWork)
             Dim objFrom As Report = New Report
@@ -763,6 +767,7 @@ Public Class frmPccI30
         Do Until objStreamReader.EndOfStream = True
             strdata = strdata + objStreamReader.ReadLine()
         Loop
+        objStreamReader.Close()
 
         Dim sCODE_Y, sCODE_N, sCODE_NN As String
         sCODE_Y = ""
@@ -873,9 +878,8 @@ Public Class frmPccI30
         fsetSclData.FCODE_C4 = sCODE_Y + "變更起造人"
         Call Get_C(CStr(_dataArray("C_5")), sCODE_Y)
         fsetSclData.FCODE_C5 = sCODE_Y + "山坡地雜項執照"
-        ' Get_C leaves sCODE_Y untouched unless the value is "Y" or "N". Any other Check_YN value
-        ' therefore repeats the box drawn for C_5. The single glyph fits CHECK_YN's MaxLength of
-        ' 1.
+        ' Get_C clears sCODE_Y unless the value is "Y" or "N", so any other Check_YN value prints
+        ' blank. The single glyph fits CHECK_YN's MaxLength of 1.
         Call Get_C(CStr(_dataArray("Check_YN")), sCODE_Y)
         fsetSclData.FCODE_Check_YN = sCODE_Y
         fsetSclData.FCODE39 = CStr(_dataArray("CODE39"))
@@ -981,6 +985,7 @@ Public Class frmPccI30
             Do Until objStreamReader.EndOfStream = True
                 strdata = strdata + objStreamReader.ReadLine()
             Loop
+            objStreamReader.Close()
 
             Dim r_return As String
             Dim buffer As Byte()
@@ -991,6 +996,7 @@ Public Class frmPccI30
             ' text is what gets sent.
             Dim url As String = "http://building-apply.publicwork.ntpc.gov.tw/docupload/docimp?index_key=" + s_3 + "&datatext=" + HttpUtility.UrlEncode(strdata) + "&arccheck=" + s_4
             buffer = MyWebRequest.DownloadData(url)
+            MyWebRequest.Dispose()
             ' The reply body is decoded as UTF-8 and used verbatim as the second barcode value. It
             ' is not trimmed or checked.
             r_return = Encoding.GetEncoding("UTF-8").GetString(buffer, 0, buffer.Length)

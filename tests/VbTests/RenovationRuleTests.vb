@@ -53,7 +53,7 @@ Public Class RenovationRuleTests
             server.Kill()
         End Using
         Dim text = run.PngText("i30pdf/sampleSelfTest_i30.png")
-        For Each line As String In {"P01_NAME: 王大明", "CTC_NUM: " & vbLf, "CODE_L1_Y: V", "CODE_L1_N: " & vbLf, "CODE_L2_N: V", "CODE_L3_NN: V", "CODE_L4_NN: V", "CODE_C1: ■拆除執照", "CODE_C2: ■室內裝修", "CODE_C5: □山坡地雜項執照", "CHECK_YN: □", "CODE392: K9-1"}
+        For Each line As String In {"P01_NAME: 王大明", "CTC_NUM: " & vbLf, "CODE_L1_Y: V", "CODE_L1_N: " & vbLf, "CODE_L2_N: V", "CODE_L3_NN: V", "CODE_L4_NN: V", "CODE_C1: ■拆除執照", "CODE_C2: 室內裝修", "CODE_C5: □山坡地雜項執照", "CHECK_YN: " & vbLf, "CODE392: K9-1"}
             Assert.Contains(line, text)
         Next
     End Sub
