@@ -41,14 +41,14 @@ Partial Class frmPccI30
         Me.Button2.Text = "審查表"
         Me.Button2.UseVisualStyleBackColor = True
         '
-        'Form1
+        'frmPccI30
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(225, 66)
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button1)
-        Me.Name = "Form1"
+        Me.Name = "frmPccI30"
         Me.Text = "Form1"
         Me.ResumeLayout(False)
 

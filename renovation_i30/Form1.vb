@@ -10,16 +10,15 @@ Imports System.Web
 
 Public Class frmPccI30
     Private PrintTableWork As DataTable
-    Private FData As New List(Of setSclData)
     Private fsetSclData As New setSclData
     ''' <summary>
-    ''' These hold the "/"-separated fields of sampleSelfTest_i30.txt, filled in Form1_Load.
+    ''' These hold the "/"-separated fields of sampleSelfTest_i30.txt, filled in frmPccI30_Load.
     ''' </summary>
-    Dim s_0, s_1, s_2, s_3, s_4 As String
+    Dim sMode, sApplicant, sSite, sIndexKey, sArcCheck As String
     ''' <summary>
-    ''' This is set only when s_0 is "2", before Button2_Click runs.
+    ''' This is set only when sMode is "2", before Button2_Click runs.
     ''' </summary>
-    Private code1128 As String
+    Private code128 As String
     Private SystemPath As String = Application.StartupPath
     Public sPrintDataGridView As DataGridView
     ''' <summary>
@@ -132,7 +131,7 @@ Public Class frmPccI30
     End Sub
     ''' <summary>
     ''' Each placeholder has the form #FLD_&lt;column name&gt;#. For example, if a cell reads
-    ''' "起造人：#FLD_起造人#" and s_1 is "X", the cell becomes "起造人：X". The column g turns "#FLD_g#" into
+    ''' "起造人：#FLD_起造人#" and sApplicant is "X", the cell becomes "起造人：X". The column g turns "#FLD_g#" into
     ''' "V".
     ''' </summary>
     Private Sub MergeSheetData(ByRef sheet As HSSFSheet, ByVal drData As DataRow)  ''將一張sheet內的#FLD_#改成一筆資料庫資料
@@ -178,7 +177,7 @@ Public Class frmPccI30
             Dim MyTable As DataTable = New DataTable
 
             SetDataGridPrivate(MyTable)
-            SetJOSNDataGrid(MyTable, sPageNo)
+            SetJSONDataGrid(MyTable, sPageNo)
             MyTable.TableName = "CLSWORK_T"
             Return MyTable
         Catch ex As Exception
@@ -208,21 +207,19 @@ Public Class frmPccI30
 
     End Sub
 
-    Sub SetJOSNDataGrid(ByRef MyTable As DataTable, ByRef sPageNo As Integer)
-        ' The three values fill 起造人, 申請基地 and g in that order. Either s_1 or s_2 over 200
+    Sub SetJSONDataGrid(ByRef MyTable As DataTable, ByRef sPageNo As Integer)
+        ' The three values fill 起造人, 申請基地 and g in that order. Either sApplicant or sSite over 200
         ' characters makes Rows.Add throw.
-        MyTable.Rows.Add(s_1, s_2, "V")
+        MyTable.Rows.Add(sApplicant, sSite, "V")
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmPccI30_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Hide()
-        Dim mystr As String = ""
         Dim objStreamReader As StreamReader
         Dim allArgs As String = ""
         Dim dirpath As String
         Try
             ''改成只讀一行 ,再以,號區隔
-            allArgs = ""
             ' Encoding.Default is the system ANSI code page, so the parameter file must be saved
             ' in that code page.
             objStreamReader = New StreamReader(SystemPath & "\sampleSelfTest_i30.txt", System.Text.Encoding.Default)
@@ -240,23 +237,23 @@ Public Class frmPccI30
             End If
 
             ' The file must yield at least five "/"-separated fields. With fewer, the index throws
-            ' and the Catch shows the message. s_0 picks the mode, s_1 and s_2 feed the Excel
-            ' template, and s_3 and s_4 go into the service query.
-            Dim B() As String = allArgs.Split("/"c)
-            s_0 = B(0)
-            s_1 = B(1)
-            s_2 = B(2)
-            s_3 = B(3)
-            s_4 = B(4)
+            ' and the Catch shows the message. sMode picks the mode, sApplicant and sSite feed the Excel
+            ' template, and sIndexKey and sArcCheck go into the service query.
+            Dim fields() As String = allArgs.Split("/"c)
+            sMode = fields(0)
+            sApplicant = fields(1)
+            sSite = fields(2)
+            sIndexKey = fields(3)
+            sArcCheck = fields(4)
 
-            ' Any s_0 other than "1" or "2" just closes the form without output.
-            If s_0 = "1" Then
+            ' Any sMode other than "1" or "2" just closes the form without output.
+            If sMode = "1" Then
                 Button1_Click(Nothing, Nothing)
-            ElseIf s_0 = "2" Then
-                ' This must run before Button2_Click, because SetJOSNDataGrid_CLSWork_T copies
-                ' code1128 into the row. If the request fails, the message is shown and code1128
+            ElseIf sMode = "2" Then
+                ' This must run before Button2_Click, because SetJSONDataGrid_CLSWork_T copies
+                ' code128 into the row. If the request fails, the message is shown and code128
                 ' is left as Nothing.
-                code1128 = GetCODE128()
+                code128 = GetCODE128()
                 Button2_Click(Nothing, Nothing)
             End If
             Me.Close()
@@ -274,19 +271,19 @@ Public Class frmPccI30
             If PrintTableWork Is Nothing Then Exit Sub
             Dim datasource As New DataSet
             datasource.Tables.Add(PrintTableWork)
-            Dim objFrom As Report = New Report
-            objFrom.Load(SystemPath & "\fsrp\sampleSelfTest_I30.frx")
-            objFrom.RegisterData(datasource)
+            Dim objReport As Report = New Report
+            objReport.Load(SystemPath & "\fsrp\sampleSelfTest_I30.frx")
+            objReport.RegisterData(datasource)
             ' The name must equal the TableName set in the DataGridView overload of PrintWork.
             ' RegisterData registers each table under its TableName.
-            objFrom.GetDataSource("sampleSelfTest").Enabled = True
-            objFrom.Prepare()
+            objReport.GetDataSource("sampleSelfTest").Enabled = True
+            objReport.Prepare()
             Dim imageExport As New FastReport.Export.Image.ImageExport
             ' Each inch of the report page becomes 250 pixels. For example, an 8.27-inch-wide page
             ' exports about 2068 pixels wide.
             imageExport.Resolution = 250
-            objFrom.Export(imageExport, SystemPath & "\i30pdf\sampleSelfTest_i30.png")
-            objFrom.Dispose()
+            objReport.Export(imageExport, SystemPath & "\i30pdf\sampleSelfTest_i30.png")
+            objReport.Dispose()
             datasource = Nothing
             Me.Close()
 
@@ -304,7 +301,7 @@ Public Class frmPccI30
             Dim MyTable As DataTable = New DataTable
 
             SetDataGridPrivate_CLSWork_T(MyTable)
-            SetJOSNDataGrid_CLSWork_T(MyTable)
+            SetJSONDataGrid_CLSWork_T(MyTable)
             MyTable.TableName = "sampleSelfTest"
             Return MyTable
         Catch ex As Exception
@@ -312,7 +309,7 @@ Public Class frmPccI30
         End Try
     End Function
     ''' <summary>
-    ''' Besides matching the positional row in SetJOSNDataGrid_CLSWork_T, these column names are the
+    ''' Besides matching the positional row in SetJSONDataGrid_CLSWork_T, these column names are the
     ''' field names the .frx report binds to.
     ''' </summary>
     Sub SetDataGridPrivate_CLSWork_T(ByRef MyTable As DataTable)
@@ -755,12 +752,10 @@ Public Class frmPccI30
         MyColumn.MaxLength = 1
         MyTable.Columns.Add(MyColumn)
     End Sub
-    Sub SetJOSNDataGrid_CLSWork_T(ByRef MyTable As DataTable)
-        Dim mystr As String = ""
+    Sub SetJSONDataGrid_CLSWork_T(ByRef MyTable As DataTable)
         Dim objStreamReader As StreamReader
         Dim strdata As String = ""
         ''改成只讀一行 ,再以,號區隔
-        strdata = ""
         ' This is the same D file that GetCODE128 sends to the service. The barcode reply and the
         ' printed fields therefore come from one case.
         objStreamReader = New StreamReader(SystemPath & "\sampleSelfTest_i30_D.txt", System.Text.Encoding.Default)
@@ -778,61 +773,61 @@ Public Class frmPccI30
         ' name, number, address and land fields are Base64 again inside the JSON, so they are
         ' decoded a second time. SCD_NO, SCD_SEQ, REG_KIND, CODE39 and BMSBASE_LICLINK_1 are read
         ' as plain text. The DirectCast throws if the JSON root is not an object.
-        Dim _dataArray As JObject = DirectCast(JsonConvert.DeserializeObject(GetBase64(strdata)), JObject)  ''JObject
-        fsetSclData.FSCD_NO = CStr(_dataArray("SCD_NO"))
-        fsetSclData.FSCD_SEQ = CStr(_dataArray("SCD_SEQ"))
-        fsetSclData.FREG_KIND = CStr(_dataArray("REG_KIND"))
-        fsetSclData.FP01_NAME = GetBase64(CStr(_dataArray("P01_NAME")))
-        fsetSclData.FCTC_NUM = GetBase64(CStr(_dataArray("CTC_NUM")))
-        fsetSclData.FADDR_DES = GetBase64(CStr(_dataArray("ADDR_DES")))
-        fsetSclData.FLAND_DES = GetBase64(CStr(_dataArray("LAND_DES")))
+        Dim jsonData As JObject = DirectCast(JsonConvert.DeserializeObject(GetBase64(strdata)), JObject)
+        fsetSclData.FSCD_NO = CStr(jsonData("SCD_NO"))
+        fsetSclData.FSCD_SEQ = CStr(jsonData("SCD_SEQ"))
+        fsetSclData.FREG_KIND = CStr(jsonData("REG_KIND"))
+        fsetSclData.FP01_NAME = GetBase64(CStr(jsonData("P01_NAME")))
+        fsetSclData.FCTC_NUM = GetBase64(CStr(jsonData("CTC_NUM")))
+        fsetSclData.FADDR_DES = GetBase64(CStr(jsonData("ADDR_DES")))
+        fsetSclData.FLAND_DES = GetBase64(CStr(jsonData("LAND_DES")))
 
         ' sCODE_Y, sCODE_N and sCODE_NN are overwritten on each call. They must be copied out
         ' before the next item is read.
-        Call Get_A011(CStr(_dataArray("L_1")), sCODE_Y, sCODE_N, sCODE_NN)
+        Call Get_A011(CStr(jsonData("L_1")), sCODE_Y, sCODE_N, sCODE_NN)
         fsetSclData.FCODE_L1_Y = sCODE_Y
         fsetSclData.FCODE_L1_N = sCODE_N
         fsetSclData.FCODE_L1_NN = sCODE_NN
-        Call Get_A011(CStr(_dataArray("L_2")), sCODE_Y, sCODE_N, sCODE_NN)
+        Call Get_A011(CStr(jsonData("L_2")), sCODE_Y, sCODE_N, sCODE_NN)
         fsetSclData.FCODE_L2_Y = sCODE_Y
         fsetSclData.FCODE_L2_N = sCODE_N
         fsetSclData.FCODE_L2_NN = sCODE_NN
-        Call Get_A011(CStr(_dataArray("L_3")), sCODE_Y, sCODE_N, sCODE_NN)
+        Call Get_A011(CStr(jsonData("L_3")), sCODE_Y, sCODE_N, sCODE_NN)
         fsetSclData.FCODE_L3_Y = sCODE_Y
         fsetSclData.FCODE_L3_N = sCODE_N
         fsetSclData.FCODE_L3_NN = sCODE_NN
 
-        Call Get_A011(CStr(_dataArray("L_4")), sCODE_Y, sCODE_N, sCODE_NN)
+        Call Get_A011(CStr(jsonData("L_4")), sCODE_Y, sCODE_N, sCODE_NN)
         fsetSclData.FCODE_L4_Y = sCODE_Y
         fsetSclData.FCODE_L4_N = sCODE_N
         fsetSclData.FCODE_L4_NN = sCODE_NN
 
-        Call Get_A011(CStr(_dataArray("L_5")), sCODE_Y, sCODE_N, sCODE_NN)
+        Call Get_A011(CStr(jsonData("L_5")), sCODE_Y, sCODE_N, sCODE_NN)
         fsetSclData.FCODE_L5_Y = sCODE_Y
         fsetSclData.FCODE_L5_N = sCODE_N
         fsetSclData.FCODE_L5_NN = sCODE_NN
 
-        Call Get_A011(CStr(_dataArray("L_6")), sCODE_Y, sCODE_N, sCODE_NN)
+        Call Get_A011(CStr(jsonData("L_6")), sCODE_Y, sCODE_N, sCODE_NN)
         fsetSclData.FCODE_L6_Y = sCODE_Y
         fsetSclData.FCODE_L6_N = sCODE_N
         fsetSclData.FCODE_L6_NN = sCODE_NN
 
-        Call Get_A011(CStr(_dataArray("L_7")), sCODE_Y, sCODE_N, sCODE_NN)
+        Call Get_A011(CStr(jsonData("L_7")), sCODE_Y, sCODE_N, sCODE_NN)
         fsetSclData.FCODE_L7_Y = sCODE_Y
         fsetSclData.FCODE_L7_N = sCODE_N
         fsetSclData.FCODE_L7_NN = sCODE_NN
 
-        Call Get_A011(CStr(_dataArray("L_8")), sCODE_Y, sCODE_N, sCODE_NN)
+        Call Get_A011(CStr(jsonData("L_8")), sCODE_Y, sCODE_N, sCODE_NN)
         fsetSclData.FCODE_L8_Y = sCODE_Y
         fsetSclData.FCODE_L8_N = sCODE_N
         fsetSclData.FCODE_L8_NN = sCODE_NN
 
-        Call Get_A011(CStr(_dataArray("L_9")), sCODE_Y, sCODE_N, sCODE_NN)
+        Call Get_A011(CStr(jsonData("L_9")), sCODE_Y, sCODE_N, sCODE_NN)
         fsetSclData.FCODE_L9_Y = sCODE_Y
         fsetSclData.FCODE_L9_N = sCODE_N
         fsetSclData.FCODE_L9_NN = sCODE_NN
 
-        Call Get_A011(CStr(_dataArray("L_10")), sCODE_Y, sCODE_N, sCODE_NN)
+        Call Get_A011(CStr(jsonData("L_10")), sCODE_Y, sCODE_N, sCODE_NN)
         fsetSclData.FCODE_L10_Y = sCODE_Y
         fsetSclData.FCODE_L10_N = sCODE_N
         fsetSclData.FCODE_L10_NN = sCODE_NN
@@ -866,28 +861,28 @@ Public Class frmPccI30
         fsetSclData.FCODE_R9_N = ""
         fsetSclData.FCODE_R9_NN = ""
 
-        Call Get_C(CStr(_dataArray("C_1")), sCODE_Y)
+        Call Get_C(CStr(jsonData("C_1")), sCODE_Y)
         ' For example, a C_1 of "Y" gives "■拆除執照" and "N" gives "□拆除執照". Each label must stay
         ' within the column's MaxLength of 20.
         fsetSclData.FCODE_C1 = sCODE_Y + "拆除執照"
-        Call Get_C(CStr(_dataArray("C_2")), sCODE_Y)
+        Call Get_C(CStr(jsonData("C_2")), sCODE_Y)
         fsetSclData.FCODE_C2 = sCODE_Y + "室內裝修"
-        Call Get_C(CStr(_dataArray("C_3")), sCODE_Y)
+        Call Get_C(CStr(jsonData("C_3")), sCODE_Y)
         fsetSclData.FCODE_C3 = sCODE_Y + "變更使用者"
-        Call Get_C(CStr(_dataArray("C_4")), sCODE_Y)
+        Call Get_C(CStr(jsonData("C_4")), sCODE_Y)
         fsetSclData.FCODE_C4 = sCODE_Y + "變更起造人"
-        Call Get_C(CStr(_dataArray("C_5")), sCODE_Y)
+        Call Get_C(CStr(jsonData("C_5")), sCODE_Y)
         fsetSclData.FCODE_C5 = sCODE_Y + "山坡地雜項執照"
         ' Get_C clears sCODE_Y unless the value is "Y" or "N", so any other Check_YN value prints
         ' blank. The single glyph fits CHECK_YN's MaxLength of 1.
-        Call Get_C(CStr(_dataArray("Check_YN")), sCODE_Y)
+        Call Get_C(CStr(jsonData("Check_YN")), sCODE_Y)
         fsetSclData.FCODE_Check_YN = sCODE_Y
-        fsetSclData.FCODE39 = CStr(_dataArray("CODE39"))
-        fsetSclData.FP02_NAME = GetBase64(CStr(_dataArray("P02_NAME")))
-        fsetSclData.FP02_TEL = GetBase64(CStr(_dataArray("P02_TEL")))
-        fsetSclData.FCONT_NAME = GetBase64(CStr(_dataArray("CONT_NAME")))
-        fsetSclData.FBMSBASE_LICLINK_1 = CStr(_dataArray("BMSBASE_LICLINK_1"))
-        fsetSclData.FCODE39_1 = code1128
+        fsetSclData.FCODE39 = CStr(jsonData("CODE39"))
+        fsetSclData.FP02_NAME = GetBase64(CStr(jsonData("P02_NAME")))
+        fsetSclData.FP02_TEL = GetBase64(CStr(jsonData("P02_TEL")))
+        fsetSclData.FCONT_NAME = GetBase64(CStr(jsonData("CONT_NAME")))
+        fsetSclData.FBMSBASE_LICLINK_1 = CStr(jsonData("BMSBASE_LICLINK_1"))
+        fsetSclData.FCODE39_1 = code128
 
         ' Values are added by position, so this list must follow the column order in
         ' SetDataGridPrivate_CLSWork_T exactly. FCODE39_1, the value fetched from the service,
@@ -976,34 +971,30 @@ Public Class frmPccI30
 
     Private Function GetCODE128() As String
         Try
-            Dim mystr As String = ""
             Dim objStreamReader As StreamReader
             Dim strdata As String = ""
             ''改成只讀一行 ,再以,號區隔
-            strdata = ""
             objStreamReader = New StreamReader(SystemPath & "\sampleSelfTest_i30_D.txt", System.Text.Encoding.Default)
             Do Until objStreamReader.EndOfStream = True
                 strdata = strdata + objStreamReader.ReadLine()
             Loop
             objStreamReader.Close()
 
-            Dim r_return As String
             Dim buffer As Byte()
-            Dim MyWebRequest As WebClient
-            MyWebRequest = New WebClient()
+            Dim client As WebClient
+            client = New WebClient()
             ' Only datatext is URL-encoded. index_key and arccheck are appended exactly as read
             ' from the parameter file, so they must already be URL-safe. The raw, undecoded D file
             ' text is what gets sent.
-            Dim url As String = "http://building-apply.publicwork.ntpc.gov.tw/docupload/docimp?index_key=" + s_3 + "&datatext=" + HttpUtility.UrlEncode(strdata) + "&arccheck=" + s_4
-            buffer = MyWebRequest.DownloadData(url)
-            MyWebRequest.Dispose()
+            Dim url As String = "http://building-apply.publicwork.ntpc.gov.tw/docupload/docimp?index_key=" + sIndexKey + "&datatext=" + HttpUtility.UrlEncode(strdata) + "&arccheck=" + sArcCheck
+            buffer = client.DownloadData(url)
+            client.Dispose()
             ' The reply body is decoded as UTF-8 and used verbatim as the second barcode value. It
             ' is not trimmed or checked.
-            r_return = Encoding.GetEncoding("UTF-8").GetString(buffer, 0, buffer.Length)
-            Return r_return
+            Return Encoding.UTF8.GetString(buffer)
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString())
         End Try
     End Function
-End Class  ''Form1
+End Class
