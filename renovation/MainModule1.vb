@@ -2,7 +2,6 @@ Module MainModule1
     Dim params As New Dictionary(Of String, String)
     Private Sub execApp()
         Dim strPas = params("PAS")
-        Dim indexKey = params("INDEX_KEY")
 
         ' An unmatched PAS opens nothing and shows no warning.
         If strPas.Equals("I80") Then
@@ -28,7 +27,7 @@ Module MainModule1
     Private Sub parseParams()
         'PAS=I80.12084502443
         For Each exeStr As String In My.Application.CommandLineArgs
-            Dim strArray As String() = exeStr.Split(New Char() {CChar("="c)})
+            Dim strArray As String() = exeStr.Split("="c)
             If strArray.Length = 2 Then
                 ' A repeated key makes Add throw, and main shows that as a warning.
                 params.Add(strArray(0), strArray(1))
