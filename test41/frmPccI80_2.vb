@@ -12,7 +12,6 @@ Imports FastReport.Export.Image
 ''' </summary>
 Public Class frmPccI80_2
 
-    Private FData As List(Of setSclData) = New List(Of setSclData)()
     Private fsetSclData As setSclData = New setSclData()
     ''' <summary>
     ''' Application.StartupPath is the folder of the executable, so the input file, template and
@@ -89,11 +88,11 @@ Public Class frmPccI80_2
     Private Sub Get_A012(ByVal sMO As String, ByRef sMO1 As String, ByRef sMO2 As String)
         If sMO = "Y" Then
             ' "Y" gives a filled box first and an empty one second, and "N" the reverse.
-            sMO1 = ChrW(&H25A0) '"■"
-            sMO2 = ChrW(&H25A1) '"□"
+            sMO1 = "■"
+            sMO2 = "□"
         ElseIf sMO = "N" Then
-            sMO1 = ChrW(&H25A1) '"□"
-            sMO2 = ChrW(&H25A0) '"■"
+            sMO1 = "□"
+            sMO2 = "■"
         End If
     End Sub
     ''' <summary>
@@ -107,15 +106,15 @@ Public Class frmPccI80_2
         If sMO = "Y" Then
             ' Three spaces separate the two boxes, giving 2 + 3 + 2 = 7 characters, within the
             ' 10-character limit of the R and C columns.
-            sMO1 = "■是" & ChrW(32) & ChrW(32) & ChrW(32) & "□否"
+            sMO1 = "■是   □否"
         ElseIf sMO = "N" Then
-            sMO1 = "□是" & ChrW(32) & ChrW(32) & ChrW(32) & "■否"
+            sMO1 = "□是   ■否"
         Else
             sMO1 = ""
         End If
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmPccI80_2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
 
@@ -129,7 +128,7 @@ Public Class frmPccI80_2
     End Sub
 
 
-    Private Sub Form1_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub frmPccI80_2_Shown(sender As Object, e As EventArgs) Handles Me.Shown
 
         ' Shown is raised once, after the form is first displayed, so the export runs without a
         ' click and the form closes itself on success.
@@ -189,7 +188,7 @@ Public Class frmPccI80_2
             SetDataGridPrivate_CLSWork_T(myTable)
             ' Must run after the columns exist, because Rows.Add fills them by position and throws
             ' when given more values than there are columns.
-            SetJOSNDataGrid_CLSWork_T(myTable)
+            SetJSONDataGrid_CLSWork_T(myTable)
             '-------------------------------------------------------------------
             myTable.TableName = "sampleSelfTest"
             ' On any exception the catch below shows the message, and the function returns
@@ -215,7 +214,7 @@ Public Class frmPccI80_2
         ' 案件編號
         MyColumn.DataType = System.Type.GetType("System.String")
         ' Columns are added in the order Rows.Add fills them. Inserting, removing or moving one
-        ' here needs the same change in the value list of SetJOSNDataGrid_CLSWork_T. MaxLength on
+        ' here needs the same change in the value list of SetJSONDataGrid_CLSWork_T. MaxLength on
         ' each string column is checked when the row is added, not when the report renders.
         MyColumn.ColumnName = "SCD_NO"
         '欄位名稱 
@@ -713,12 +712,11 @@ Public Class frmPccI80_2
     End Sub
 
 
-    Public Sub SetJOSNDataGrid_CLSWork_T(ByRef MyTable As DataTable)
+    Public Sub SetJSONDataGrid_CLSWork_T(ByRef MyTable As DataTable)
 
         '變數
-        Dim Path As String = ""
+        Dim jsonText As String = ""
         Dim RowValue As String = "" '讀檔一行的值
-        Dim tLine As String = ""
         Dim FilePath As String = SystemPath + "\sampleSelfTest.txt"
         ' Encoding.Default is the system ANSI code page, so plain non-ASCII fields depend on the
         ' machine's locale. The Base64 fields are ASCII and are decoded as UTF-8 later, so their
@@ -731,7 +729,7 @@ Public Class frmPccI80_2
             ' Line breaks are dropped. JSON needs no whitespace between tokens and allows no raw
             ' line break inside a string, so joining the lines does not change how a valid file
             ' parses.
-            Path = Path + RowValue '累加
+            jsonText = jsonText + RowValue '累加
         End While
         srReader.Close()
 
@@ -742,7 +740,7 @@ Public Class frmPccI80_2
         ' DeserializeObject returns Object, and this assignment needs the file's top-level value
         ' to be a JSON object, otherwise the cast to JObject fails. Missing keys are not an error
         ' here: the indexer returns Nothing, and the problem shows up where the value is used.
-        Dim tSCL As JObject = JsonConvert.DeserializeObject(Path)
+        Dim tSCL As JObject = JsonConvert.DeserializeObject(jsonText)
 
 
         ' SCD_NO, SCD_SEQ and REG_KIND are copied as read and are limited to 20, 20 and 30

@@ -75,7 +75,7 @@ Partial Class frmPccI80_2
         Me.Button4.Text = "Button4"
         Me.Button4.UseVisualStyleBackColor = True
         '
-        'Form1
+        'frmPccI80_2
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -87,7 +87,7 @@ Partial Class frmPccI80_2
         Me.Controls.Add(Me.Label1)
         Me.MaximizeBox = False
         Me.MinimizeBox = False
-        Me.Name = "Form1"
+        Me.Name = "frmPccI80_2"
         Me.Text = "台中市建造執照申請案首次掛號"
         Me.ResumeLayout(False)
         Me.PerformLayout()
