@@ -1,5 +1,5 @@
 ''' <summary>
-''' Form1_Load reads the command line and runs one export path. Each path closes the form when it
+''' frmPccI80_Load reads the command line and runs one export path. Each path closes the form when it
 ''' finishes without error, and the buttons run the same handlers.
 ''' </summary>
 Public Class frmPccI80
@@ -7,7 +7,7 @@ Public Class frmPccI80
     Dim strPath As String = "" '資料庫路徑
     Dim strPassword As String = "" '資料庫密碼
 
-    Dim connetionString As String = ""
+    Dim connectionString As String = ""
     Dim connectionA0 As System.Data.OleDb.OleDbConnection '
     Dim connectionA1 As System.Data.OleDb.OleDbConnection '建照案件主檔
     Dim connectionA2 As System.Data.OleDb.OleDbConnection '申請書附註檔
@@ -28,7 +28,7 @@ Public Class frmPccI80
     Dim strType As String = ""
     ''' <summary>
     ''' Expected as YYYMMDD (a three-digit year, then month and day). It is read only in
-    ''' SetJOSNDataGrid_BMSBLD.
+    ''' SetJSONDataGrid_BMSBLD.
     ''' </summary>
     Dim sYYYMMDD As String = ""
     Dim sNO1 As String = ""
@@ -37,7 +37,6 @@ Public Class frmPccI80
     '查核主檔_SSCHK1
     Dim SystemPath As String = System.Windows.Forms.Application.StartupPath   '取得執行檔位置
     '----- SCLDATA 流水號 -----
-    Dim FData As New List(Of setSclData)
     ''' <summary>
     ''' The fset… holders live as long as the form. Each builder overwrites their fields row by row,
     ''' so a field not set in the current pass keeps its value from an earlier row.
@@ -52,9 +51,8 @@ Public Class frmPccI80
     Dim PrintTableWork_BMSBLD_BLK As DataTable '
     '---------------------建造行為起造人-----------------------------------------
     '----- BMSP0102 流水號 -----
-    Dim FBMSData As New List(Of setBMSP0102Data)
     ''' <summary>
-    ''' fsetBMSP0102Data is filled in parts by SetJOSNDataGrid_BMSP01, GetBMSP02, GetBMSLAN and
+    ''' fsetBMSP0102Data is filled in parts by SetJSONDataGrid_BMSP01, GetBMSP02, GetBMSLAN and
     ''' GetBMSBASE. The row is complete only after all four have run.
     ''' </summary>
     Dim fsetBMSP0102Data As New setBMSP0102Data
@@ -91,24 +89,24 @@ Public Class frmPccI80
         ' Microsoft.Jet.OLEDB.4.0 exists only as a 32-bit provider, so the process has to run as
         ' x86 for this connection to open. The database is always Build.mdb in the folder of the
         ' executable.
-        connetionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source=" & strPath & ";Jet OLEDB:Database Password=" & strPassword & ";"
+        connectionString = "Provider = Microsoft.Jet.OLEDB.4.0;Data Source=" & strPath & ";Jet OLEDB:Database Password=" & strPassword & ";"
 
-        connectionA0 = New System.Data.OleDb.OleDbConnection(connetionString)
+        connectionA0 = New System.Data.OleDb.OleDbConnection(connectionString)
 
-        connectionA1 = New System.Data.OleDb.OleDbConnection(connetionString)
-        connectionA2 = New System.Data.OleDb.OleDbConnection(connetionString)
-        connectionA3 = New System.Data.OleDb.OleDbConnection(connetionString)
-        connectionA4 = New System.Data.OleDb.OleDbConnection(connetionString)
-        connectionB0 = New System.Data.OleDb.OleDbConnection(connetionString)
-        connection0 = New System.Data.OleDb.OleDbConnection(connetionString)
-        connection1 = New System.Data.OleDb.OleDbConnection(connetionString)
-        connection2 = New System.Data.OleDb.OleDbConnection(connetionString)
-        connection3 = New System.Data.OleDb.OleDbConnection(connetionString)
-        connection4 = New System.Data.OleDb.OleDbConnection(connetionString)
-        connection5 = New System.Data.OleDb.OleDbConnection(connetionString)
+        connectionA1 = New System.Data.OleDb.OleDbConnection(connectionString)
+        connectionA2 = New System.Data.OleDb.OleDbConnection(connectionString)
+        connectionA3 = New System.Data.OleDb.OleDbConnection(connectionString)
+        connectionA4 = New System.Data.OleDb.OleDbConnection(connectionString)
+        connectionB0 = New System.Data.OleDb.OleDbConnection(connectionString)
+        connection0 = New System.Data.OleDb.OleDbConnection(connectionString)
+        connection1 = New System.Data.OleDb.OleDbConnection(connectionString)
+        connection2 = New System.Data.OleDb.OleDbConnection(connectionString)
+        connection3 = New System.Data.OleDb.OleDbConnection(connectionString)
+        connection4 = New System.Data.OleDb.OleDbConnection(connectionString)
+        connection5 = New System.Data.OleDb.OleDbConnection(connectionString)
 
     End Sub
-    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPccI80_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
 
         'C21-1-E1建造執照驗核自行檢查表()
@@ -257,7 +255,7 @@ Public Class frmPccI80
         Try
             Dim MyTable As New DataTable
             Call SetDataGridPrivate_BMSBLD(MyTable)
-            Call SetJOSNDataGrid_BMSBLD(MyTable)
+            Call SetJSONDataGrid_BMSBLD(MyTable)
             MyTable.TableName = "BMSBLD_i80_A0"
             Return MyTable
         Catch ex As Exception
@@ -266,7 +264,7 @@ Public Class frmPccI80
         End Try
     End Function
     ''' <summary>
-    ''' Column order here is the contract for SetJOSNDataGrid_BMSBLD, which fills the row by
+    ''' Column order here is the contract for SetJSONDataGrid_BMSBLD, which fills the row by
     ''' position with Rows.Add. Adding, removing or moving a column here needs the same change in
     ''' that argument list. DataTable enforces MaxLength. A longer value, such as an 11-character
     ''' COM_BOSS_NAME, throws ArgumentException when the row is added, and PrintWork turns that into
@@ -707,7 +705,7 @@ Public Class frmPccI80
 
     End Sub
     '-----資料內容-----
-    Public Sub SetJOSNDataGrid_BMSBLD(ByRef MyTable As DataTable)
+    Public Sub SetJSONDataGrid_BMSBLD(ByRef MyTable As DataTable)
         ' Reads the BMSBLD case row and derives the display strings into the form-level
         ' fsetSclData. These are the zone and word descriptions, the company and builder IDs, and
         ' the document date line. It then adds exactly one row.
@@ -962,7 +960,7 @@ Public Class frmPccI80
     End Sub
 
     ''' <summary>
-    ''' Column order must match the Rows.Add list in SetJOSNDataGrid_BMSBLDD. STORY_CODE holds the
+    ''' Column order must match the Rows.Add list in SetJSONDataGrid_BMSBLDD. STORY_CODE holds the
     ''' decoded STC description, not the raw code.
     ''' </summary>
     Public Sub SetDataGridPrivate_BMSBLDD(ByRef MyTable As DataTable)
@@ -1012,7 +1010,7 @@ Public Class frmPccI80
         Try
             Dim MyTable As New DataTable
             Call SetDataGridPrivate_BMSBLDD(MyTable)
-            Call SetJOSNDataGrid_BMSBLDD(MyTable)
+            Call SetJSONDataGrid_BMSBLDD(MyTable)
             MyTable.TableName = "BMSBLDD_i80_A0"
             Return MyTable
         Catch ex As Exception
@@ -1023,7 +1021,7 @@ Public Class frmPccI80
     ''' One output row per BMSBLDD row, so the report receives them in person_seq order. An empty
     ''' STORY_CODE prints as blank.
     ''' </summary>
-    Public Sub SetJOSNDataGrid_BMSBLDD(ByRef MyTable As DataTable)
+    Public Sub SetJSONDataGrid_BMSBLDD(ByRef MyTable As DataTable)
         Dim ds As New DataSet
         Dim strSQL As String = "SELECT * from BMSBLDD WHERE INDEX_KEY=? order by person_seq "
         connection4.Open()
@@ -1061,7 +1059,7 @@ Public Class frmPccI80
     '基本資料-建照主檔
     Public Sub SetDataGridPrivate_BMSBLD_BLK(ByRef MyTable As DataTable)
 
-        ' Column order must match the Rows.Add list in SetJOSNDataGrid_BMSBLD_BLK. STAIR_CODE
+        ' Column order must match the Rows.Add list in SetJSONDataGrid_BMSBLD_BLK. STAIR_CODE
         ' holds the decoded description.
         Dim idsc As DataColumn
         idsc = New DataColumn()
@@ -1114,7 +1112,7 @@ Public Class frmPccI80
         Try
             Dim MyTable As New DataTable
             Call SetDataGridPrivate_BMSBLD_BLK(MyTable)
-            Call SetJOSNDataGrid_BMSBLD_BLK(MyTable)
+            Call SetJSONDataGrid_BMSBLD_BLK(MyTable)
             MyTable.TableName = "BMSBLD_BLK_i80_A0"
             Return MyTable
         Catch ex As Exception
@@ -1124,7 +1122,7 @@ Public Class frmPccI80
     ''' <summary>
     ''' One row per BMSBLD_BLK row for the key, in person_seq order.
     ''' </summary>
-    Public Sub SetJOSNDataGrid_BMSBLD_BLK(ByRef MyTable As DataTable)
+    Public Sub SetJSONDataGrid_BMSBLD_BLK(ByRef MyTable As DataTable)
         Dim ds As New DataSet
         Dim strSQL As String = "SELECT * from BMSBLD_BLK WHERE INDEX_KEY=? order by person_seq "
         connection5.Open()
@@ -1170,19 +1168,19 @@ Public Class frmPccI80
             ds = New DataSet
             Dim strSQL As String = "SELECT CODE_DESC FROM BLDCODE WHERE " & s_sql_where & ""
             Dim dataAdapter As System.Data.OleDb.OleDbDataAdapter
-            Dim dataRowAdapter As System.Data.DataRow
+            Dim dataRow As System.Data.DataRow
             dataAdapter = New System.Data.OleDb.OleDbDataAdapter(strSQL, connection0)    '建立資料集
             ds = New DataSet
             dataAdapter.Fill(ds)
-            For Each dataRowAdapter In ds.Tables(0).Rows
-                back_Text = dataRowAdapter("CODE_DESC").ToString
+            For Each dataRow In ds.Tables(0).Rows
+                back_Text = dataRow("CODE_DESC").ToString
 
             Next
             connection0.Close()
             dataAdapter.Dispose()
         Catch exception As Exception
             connection0.Close()
-            MessageBox.Show(exception.Message.ToString())
+            MessageBox.Show(exception.Message)
         End Try
         Return back_Text
 
@@ -1210,14 +1208,14 @@ Public Class frmPccI80
                 dataAdapter.SelectCommand.Parameters.AddWithValue("P" & i, values(i))
             Next
             dataAdapter.Fill(ds)
-            For Each dataRowAdapter As System.Data.DataRow In ds.Tables(0).Rows
-                back_Text = dataRowAdapter("CODE_DESC").ToString
+            For Each dataRow As System.Data.DataRow In ds.Tables(0).Rows
+                back_Text = dataRow("CODE_DESC").ToString
             Next
             connection0.Close()
             dataAdapter.Dispose()
         Catch exception As Exception
             connection0.Close()
-            MessageBox.Show(exception.Message.ToString())
+            MessageBox.Show(exception.Message)
         End Try
         Return back_Text
 
@@ -1303,7 +1301,7 @@ Public Class frmPccI80
         Try
             Dim MyTable As New DataTable
             Call SetDataGridPrivate_BMSP01(MyTable)
-            Call SetJOSNDataGrid_BMSP01(MyTable)
+            Call SetJSONDataGrid_BMSP01(MyTable)
             MyTable.TableName = "BMSP01_i80_C21_1_E1"
             Return MyTable
         Catch ex As Exception
@@ -1312,7 +1310,7 @@ Public Class frmPccI80
         End Try
     End Function
     ''' <summary>
-    ''' Column order must match the Rows.Add argument list in SetJOSNDataGrid_BMSP01 exactly. That
+    ''' Column order must match the Rows.Add argument list in SetJSONDataGrid_BMSP01 exactly. That
     ''' single row is filled from BMSP01, BMSP02, BMSLAN and BMSBASE.
     ''' </summary>
     Public Sub SetDataGridPrivate_BMSP01(ByRef MyTable As DataTable)
@@ -1478,7 +1476,7 @@ Public Class frmPccI80
         ' Only the person_seq = 1 row is read. If several rows match, the last one wins.
         Dim strSQL As String = "SELECT * FROM BMSP02 WHERE INDEX_KEY=? AND person_seq =1 "
         Dim dataAdapter As System.Data.OleDb.OleDbDataAdapter
-        Dim dataRowAdapter As System.Data.DataRow
+        Dim dataRow As System.Data.DataRow
         Try
             connection2.Open()
             ds = New DataSet
@@ -1487,41 +1485,41 @@ Public Class frmPccI80
             ds = New DataSet
             dataAdapter.Fill(ds)
 
-            For Each dataRowAdapter In ds.Tables(0).Rows
+            For Each dataRow In ds.Tables(0).Rows
 
-                fsetBMSP0102Data.FBMSP02_OFFICE_NAME = dataRowAdapter("OFFICE_NAME").ToString
-                fsetBMSP0102Data.FBMSP02_C_NAME = dataRowAdapter("CNAME").ToString
+                fsetBMSP0102Data.FBMSP02_OFFICE_NAME = dataRow("OFFICE_NAME").ToString
+                fsetBMSP0102Data.FBMSP02_C_NAME = dataRow("CNAME").ToString
                 '
-                fsetBMSP0102Data.FBMSP02_COM_ID_WORD_DESC = GetBLDCODE_DESC_ARGS("code_type='WORD' AND CODE_SEQ=?", dataRowAdapter("COM_ID_WORD").ToString)
-                fsetBMSP0102Data.FBMSP02_COM_ID_WORD = dataRowAdapter("COM_ID_WORD").ToString
-                fsetBMSP0102Data.FBMSP02_COM_ID_NO = dataRowAdapter("COM_ID_NO").ToString
-                fsetBMSP0102Data.FBMSP02_COM_ID_NO1 = dataRowAdapter("COM_ID_NO1").ToString
+                fsetBMSP0102Data.FBMSP02_COM_ID_WORD_DESC = GetBLDCODE_DESC_ARGS("code_type='WORD' AND CODE_SEQ=?", dataRow("COM_ID_WORD").ToString)
+                fsetBMSP0102Data.FBMSP02_COM_ID_WORD = dataRow("COM_ID_WORD").ToString
+                fsetBMSP0102Data.FBMSP02_COM_ID_NO = dataRow("COM_ID_NO").ToString
+                fsetBMSP0102Data.FBMSP02_COM_ID_NO1 = dataRow("COM_ID_NO1").ToString
                 ' FBMSP02_COM_ID_WORD_DESC first holds the WORD lookup and is then overwritten
                 ' with the full certificate text. Example: description "X", area "A", COM_ID_NO
                 ' "123" and COM_ID_NO1 "2" give "X字第A123-2號". Unlike COM_ID in
-                ' SetJOSNDataGrid_BMSBLD, the number is not zero-padded.
-                If dataRowAdapter("COM_ID_NO1").ToString.Equals("") Then
-                    fsetBMSP0102Data.FBMSP02_COM_ID_WORD_DESC = fsetBMSP0102Data.FBMSP02_COM_ID_WORD_DESC & "字第" & dataRowAdapter("COM_ID_AREA").ToString & dataRowAdapter("COM_ID_NO").ToString & "號"
+                ' SetJSONDataGrid_BMSBLD, the number is not zero-padded.
+                If dataRow("COM_ID_NO1").ToString.Equals("") Then
+                    fsetBMSP0102Data.FBMSP02_COM_ID_WORD_DESC = fsetBMSP0102Data.FBMSP02_COM_ID_WORD_DESC & "字第" & dataRow("COM_ID_AREA").ToString & dataRow("COM_ID_NO").ToString & "號"
                 Else
-                    fsetBMSP0102Data.FBMSP02_COM_ID_WORD_DESC = fsetBMSP0102Data.FBMSP02_COM_ID_WORD_DESC & "字第" & dataRowAdapter("COM_ID_AREA").ToString & dataRowAdapter("COM_ID_NO").ToString & "-" & dataRowAdapter("COM_ID_NO1").ToString & "號"
+                    fsetBMSP0102Data.FBMSP02_COM_ID_WORD_DESC = fsetBMSP0102Data.FBMSP02_COM_ID_WORD_DESC & "字第" & dataRow("COM_ID_AREA").ToString & dataRow("COM_ID_NO").ToString & "-" & dataRow("COM_ID_NO1").ToString & "號"
 
                 End If
 
                 '
-                fsetBMSP0102Data.FBMSP02_TEL_NO = dataRowAdapter("TEL_NO").ToString
+                fsetBMSP0102Data.FBMSP02_TEL_NO = dataRow("TEL_NO").ToString
                 '
-                fsetBMSP0102Data.FBMSP02_COM_ZIP = dataRowAdapter("COM_ZIP").ToString
+                fsetBMSP0102Data.FBMSP02_COM_ZIP = dataRow("COM_ZIP").ToString
                 '
-                fsetBMSP0102Data.FBMSP02_COM_ZIP_DESC = GetBLDCODE_DESC_ARGS("code_type='ZON' AND CODE_SEQ=?", dataRowAdapter("COM_ZIP").ToString)
+                fsetBMSP0102Data.FBMSP02_COM_ZIP_DESC = GetBLDCODE_DESC_ARGS("code_type='ZON' AND CODE_SEQ=?", dataRow("COM_ZIP").ToString)
 
 
                 '
-                fsetBMSP0102Data.FBMSP02_COM_ADDRESS = dataRowAdapter("COM_ADDRESS").ToString
+                fsetBMSP0102Data.FBMSP02_COM_ADDRESS = dataRow("COM_ADDRESS").ToString
             Next
             connection2.Close()
             dataAdapter.Dispose()
         Catch exception As Exception
-            MessageBox.Show(exception.Message.ToString())
+            MessageBox.Show(exception.Message)
         End Try
     End Sub
     ''' <summary>
@@ -1531,7 +1529,7 @@ Public Class frmPccI80
         Dim ds As DataSet
         Dim strSQL As String = "SELECT * FROM BMSLAN WHERE INDEX_KEY=? AND person_seq =1 "
         Dim dataAdapter As System.Data.OleDb.OleDbDataAdapter
-        Dim dataRowAdapter As System.Data.DataRow
+        Dim dataRow As System.Data.DataRow
         Try
             connection3.Open()
             ds = New DataSet
@@ -1540,27 +1538,27 @@ Public Class frmPccI80
             ds = New DataSet
             dataAdapter.Fill(ds)
 
-            For Each dataRowAdapter In ds.Tables(0).Rows
+            For Each dataRow In ds.Tables(0).Rows
 
 
-                fsetBMSP0102Data.FBMSLAN_DIST = dataRowAdapter("DIST").ToString
-                fsetBMSP0102Data.FBMSLAN_SECTION = dataRowAdapter("SECTION").ToString
-                fsetBMSP0102Data.FBMSLAN_ROAD_NO1 = dataRowAdapter("ROAD_NO1").ToString
-                fsetBMSP0102Data.FBMSLAN_ROAD_NO2 = dataRowAdapter("ROAD_NO2").ToString
+                fsetBMSP0102Data.FBMSLAN_DIST = dataRow("DIST").ToString
+                fsetBMSP0102Data.FBMSLAN_SECTION = dataRow("SECTION").ToString
+                fsetBMSP0102Data.FBMSLAN_ROAD_NO1 = dataRow("ROAD_NO1").ToString
+                fsetBMSP0102Data.FBMSLAN_ROAD_NO2 = dataRow("ROAD_NO2").ToString
                 ' The land text is the ZON description, then the SEC description (CODE_SEQ = DIST,
                 ' SUB_SEQ = SECTION), then the land number and "地號". Example: ROAD_NO1 "45" and
                 ' ROAD_NO2 "3" end in "45-3地號". With ROAD_NO2 empty, it ends in "45地號".
-                If dataRowAdapter("ROAD_NO2").ToString.Equals("") Then
-                    fsetBMSP0102Data.FBMSLAN_DIST_DESC = GetBLDCODE_DESC_ARGS("code_type='ZON' AND CODE_SEQ=?", dataRowAdapter("DIST").ToString) + _
-                                                         GetBLDCODE_DESC_ARGS("code_type='SEC' AND CODE_SEQ=? AND SUB_SEQ=?", dataRowAdapter("DIST").ToString, dataRowAdapter("SECTION").ToString) + _
-                                                         dataRowAdapter("ROAD_NO1").ToString + _
+                If dataRow("ROAD_NO2").ToString.Equals("") Then
+                    fsetBMSP0102Data.FBMSLAN_DIST_DESC = GetBLDCODE_DESC_ARGS("code_type='ZON' AND CODE_SEQ=?", dataRow("DIST").ToString) + _
+                                                         GetBLDCODE_DESC_ARGS("code_type='SEC' AND CODE_SEQ=? AND SUB_SEQ=?", dataRow("DIST").ToString, dataRow("SECTION").ToString) + _
+                                                         dataRow("ROAD_NO1").ToString + _
                                                          "地號"
                 Else
-                    fsetBMSP0102Data.FBMSLAN_DIST_DESC = GetBLDCODE_DESC_ARGS("code_type='ZON' AND CODE_SEQ=?", dataRowAdapter("DIST").ToString) + _
-                                                         GetBLDCODE_DESC_ARGS("code_type='SEC' AND CODE_SEQ=? AND SUB_SEQ=?", dataRowAdapter("DIST").ToString, dataRowAdapter("SECTION").ToString) + _
-                                                         dataRowAdapter("ROAD_NO1").ToString + _
+                    fsetBMSP0102Data.FBMSLAN_DIST_DESC = GetBLDCODE_DESC_ARGS("code_type='ZON' AND CODE_SEQ=?", dataRow("DIST").ToString) + _
+                                                         GetBLDCODE_DESC_ARGS("code_type='SEC' AND CODE_SEQ=? AND SUB_SEQ=?", dataRow("DIST").ToString, dataRow("SECTION").ToString) + _
+                                                         dataRow("ROAD_NO1").ToString + _
                                                          "-" + _
-                                                         dataRowAdapter("ROAD_NO2").ToString + _
+                                                         dataRow("ROAD_NO2").ToString + _
                                                          "地號"
                 End If
 
@@ -1568,14 +1566,14 @@ Public Class frmPccI80
             connection3.Close()
             dataAdapter.Dispose()
         Catch exception As Exception
-            MessageBox.Show(exception.Message.ToString())
+            MessageBox.Show(exception.Message)
         End Try
     End Sub
     Public Sub GetBMSBASE()
         Dim ds As DataSet
         Dim strSQL As String = "SELECT * FROM BMSBASE WHERE INDEX_KEY=? "
         Dim dataAdapter As System.Data.OleDb.OleDbDataAdapter
-        Dim dataRowAdapter As System.Data.DataRow
+        Dim dataRow As System.Data.DataRow
         Try
             connection1.Open()
             dataAdapter = New System.Data.OleDb.OleDbDataAdapter(strSQL, connection1)    '建立資料集
@@ -1583,20 +1581,20 @@ Public Class frmPccI80
             ds = New DataSet
             dataAdapter.Fill(ds)
 
-            For Each dataRowAdapter In ds.Tables(0).Rows
+            For Each dataRow In ds.Tables(0).Rows
                 ' The use category is looked up in the I80 set (SUB_SEQ1='I80'). The I40 base
                 ' table looks codes up with SUB_SEQ1='I40'. If there are several BMSBASE rows, the
                 ' last one wins.
-                fsetBMSP0102Data.FBMSBASE_USE_CATEGORY_CODE1 = GetBLDCODE_DESC_ARGS(" CODE_TYPE='KIN' AND SUB_SEQ1='I80' AND CODE_SEQ=?", dataRowAdapter("USE_CATEGORY_CODE1").ToString)
-                fsetBMSP0102Data.FBMSBASE_LICENSE = dataRowAdapter("LICENSE_USE").ToString
-                fsetBMSP0102Data.FBMSBASE_LICENSE_OLD = dataRowAdapter("LICENSE_OLD").ToString
+                fsetBMSP0102Data.FBMSBASE_USE_CATEGORY_CODE1 = GetBLDCODE_DESC_ARGS(" CODE_TYPE='KIN' AND SUB_SEQ1='I80' AND CODE_SEQ=?", dataRow("USE_CATEGORY_CODE1").ToString)
+                fsetBMSP0102Data.FBMSBASE_LICENSE = dataRow("LICENSE_USE").ToString
+                fsetBMSP0102Data.FBMSBASE_LICENSE_OLD = dataRow("LICENSE_OLD").ToString
 
             Next
 
             connection1.Close()
             dataAdapter.Dispose()
         Catch exception As Exception
-            MessageBox.Show(exception.Message.ToString())
+            MessageBox.Show(exception.Message)
         End Try
     End Sub
     '合併地址
@@ -1673,7 +1671,7 @@ Public Class frmPccI80
         Return s_ADD
     End Function
     '-----C21-1-E1 資料內容-----
-    Public Sub SetJOSNDataGrid_BMSP01(ByRef MyTable As DataTable)
+    Public Sub SetJSONDataGrid_BMSP01(ByRef MyTable As DataTable)
         ' Builds the single applicant row. BMSP01 supplies the name, ID, phone and three
         ' addresses. GetBMSP02, GetBMSLAN and GetBMSBASE then fill the rest of fsetBMSP0102Data.
         ' All four write into the same form-level holder, so the Rows.Add below must stay after
@@ -1747,7 +1745,7 @@ Public Class frmPccI80
                         , fsetBMSP0102Data.FBMSP02_COM_ID_WORD_DESC _
                         , fsetBMSP0102Data.FBMSLAN_DIST_DESC _
                          )
-        ' connectionA1 has to be closed here. On the C21-1-E1 path, SetJOSNDataGrid_BMSSSTAIR
+        ' connectionA1 has to be closed here. On the C21-1-E1 path, SetJSONDataGrid_BMSSSTAIR
         ' opens the same connection next, and Open on an open connection throws.
         connectionA1.Close()
     End Sub
@@ -1757,7 +1755,7 @@ Public Class frmPccI80
         Try
             Dim MyTable As New DataTable
             Call SetDataGridPrivate_BMSSSTAIR(MyTable)
-            Call SetJOSNDataGrid_BMSSSTAIR(MyTable)
+            Call SetJSONDataGrid_BMSSSTAIR(MyTable)
             MyTable.TableName = "BMSSTAIR_i80_C21_1_E1"
             Return MyTable
         Catch ex As Exception
@@ -1766,7 +1764,7 @@ Public Class frmPccI80
         End Try
     End Function
     ''' <summary>
-    ''' Column order must match the Rows.Add list in SetJOSNDataGrid_BMSSSTAIR.
+    ''' Column order must match the Rows.Add list in SetJSONDataGrid_BMSSSTAIR.
     ''' </summary>
     Public Sub SetDataGridPrivate_BMSSSTAIR(ByRef MyTable As DataTable)
         Dim idsc As DataColumn
@@ -1848,7 +1846,7 @@ Public Class frmPccI80
 
     End Sub
     '-----資料內容-----
-    Public Sub SetJOSNDataGrid_BMSSSTAIR(ByRef MyTable As DataTable)
+    Public Sub SetJSONDataGrid_BMSSSTAIR(ByRef MyTable As DataTable)
         ' One row per BMSSTAIR row, in person_seq order. STORY_CODE and STORY_CODE_TEAR are
         ' decoded through STC, with the first character as CODE_SEQ and the rest as SUB_SEQ. Areas
         ' pass through as stored text, without the rounding and totals of the I40 version.
@@ -1917,7 +1915,7 @@ Public Class frmPccI80
         Try
             Dim MyTable As New DataTable
             Call SetDataGridPrivate_BMSMEMO(MyTable)
-            Call SetJOSNDataGrid_BMSMEMO(MyTable)
+            Call SetJSONDataGrid_BMSMEMO(MyTable)
             MyTable.TableName = "BMSMEMO_i80_C21_1_E1"
             Return MyTable
         Catch ex As Exception
@@ -1937,7 +1935,7 @@ Public Class frmPccI80
 
     End Sub
     '-----資料內容-----
-    Public Sub SetJOSNDataGrid_BMSMEMO(ByRef MyTable As DataTable)
+    Public Sub SetJSONDataGrid_BMSMEMO(ByRef MyTable As DataTable)
         Dim ds As New DataSet
         'DESE
         Dim strSQL As String = "SELECT A.*  from BMSMEMO A  WHERE A.INDEX_KEY=? order by person_seq"
@@ -1993,7 +1991,7 @@ Public Class frmPccI80
             '
             Dim report1 As New FastReport.Report()
             ' Any strType other than "I40_17" that reaches this point uses the I40_18 template.
-            ' Form1_Load only sends these two values here.
+            ' frmPccI80_Load only sends these two values here.
             If strType.Equals("I40_17") Then
                 '
                 report1.Load(SystemPath & "\fsrp\renovation_I40_17.frx")
@@ -2080,7 +2078,7 @@ Public Class frmPccI80
         Try
             Dim MyTable As New DataTable
             Call SetDataGridPrivate_BMSP01(MyTable)
-            Call SetJOSNDataGrid_BMSP01(MyTable)
+            Call SetJSONDataGrid_BMSP01(MyTable)
             MyTable.TableName = "BMSP01_I40_17"
             Return MyTable
         Catch ex As Exception
@@ -2094,7 +2092,7 @@ Public Class frmPccI80
         Try
             Dim MyTable As New DataTable
             Call SetDataGridPrivate_BMSMEMO(MyTable)
-            Call SetJOSNDataGrid_BMSMEMO(MyTable)
+            Call SetJSONDataGrid_BMSMEMO(MyTable)
             MyTable.TableName = "BMSMEMO_I40_17"
             Return MyTable
         Catch ex As Exception
@@ -2107,7 +2105,7 @@ Public Class frmPccI80
         Try
             Dim MyTable As New DataTable
             Call SetDataGridPrivate_BMSBASE_I40_17(MyTable)
-            Call SetJOSNDataGrid_BMSBASE_I40_17(MyTable)
+            Call SetJSONDataGrid_BMSBASE_I40_17(MyTable)
             MyTable.TableName = "BMSBASE_I40_17"
             Return MyTable
         Catch ex As Exception
@@ -2115,7 +2113,7 @@ Public Class frmPccI80
         End Try
     End Function
     ''' <summary>
-    ''' Column order must match the Rows.Add list in SetJOSNDataGrid_BMSBASE_I40_17. The last
+    ''' Column order must match the Rows.Add list in SetJSONDataGrid_BMSBASE_I40_17. The last
     ''' column, FNOW_DATE, receives the generated date line, not a database field.
     ''' </summary>
     Public Sub SetDataGridPrivate_BMSBASE_I40_17(ByRef MyTable As DataTable)
@@ -2222,7 +2220,7 @@ Public Class frmPccI80
         MyTable.Columns.Add(idsc)
     End Sub
     '-----資料內容-----
-    Public Sub SetJOSNDataGrid_BMSBASE_I40_17(ByRef MyTable As DataTable)
+    Public Sub SetJSONDataGrid_BMSBASE_I40_17(ByRef MyTable As DataTable)
         Dim ds As New DataSet
 
         ' One output row per BMSBASE row for the key.
@@ -2348,7 +2346,7 @@ Public Class frmPccI80
         Try
             Dim MyTable As New DataTable
             Call SetDataGridPrivate_BMSSSTAIR_I40_17(MyTable)
-            Call SetJOSNDataGrid_BMSSSTAIR_I40_17(MyTable)
+            Call SetJSONDataGrid_BMSSSTAIR_I40_17(MyTable)
             MyTable.TableName = "BMSSSTAIR_I40_17"
             Return MyTable
         Catch ex As Exception
@@ -2356,7 +2354,7 @@ Public Class frmPccI80
         End Try
     End Function
     ''' <summary>
-    ''' Column order must match the Rows.Add calls in SetJOSNDataGrid_BMSSSTAIR_I40_17, including
+    ''' Column order must match the Rows.Add calls in SetJSONDataGrid_BMSSSTAIR_I40_17, including
     ''' the 總計 row, which uses the same order.
     ''' </summary>
     Public Sub SetDataGridPrivate_BMSSSTAIR_I40_17(ByRef MyTable As DataTable)
@@ -2440,7 +2438,7 @@ Public Class frmPccI80
     End Sub
 
     '-----資料內容-----
-    Public Sub SetJOSNDataGrid_BMSSSTAIR_I40_17(ByRef MyTable As DataTable)
+    Public Sub SetJSONDataGrid_BMSSSTAIR_I40_17(ByRef MyTable As DataTable)
         ' Builds the floor table for the I40 reports. It adds one row per BMSSTAIR row in
         ' person_seq order, then a 總計 row with the column sums when there is at least one row.
         Dim ds As New DataSet
@@ -2606,8 +2604,8 @@ Public Class frmPccI80
                       , "" _
                       )
         End If
-        ' connectionA4 is used in turn by this method, SetJOSNDataGrid_BMSP03_I40_18 and
-        ' SetJOSNDataGrid_BMSP04_I40_18. Each of them must close it before the next one opens it.
+        ' connectionA4 is used in turn by this method, SetJSONDataGrid_BMSP03_I40_18 and
+        ' SetJSONDataGrid_BMSP04_I40_18. Each of them must close it before the next one opens it.
         connectionA4.Close()
 
     End Sub
@@ -2616,7 +2614,7 @@ Public Class frmPccI80
         Try
             Dim MyTable As New DataTable
             Call SetDataGridPrivate_BMSP03_I40_18(MyTable)
-            Call SetJOSNDataGrid_BMSP03_I40_18(MyTable)
+            Call SetJSONDataGrid_BMSP03_I40_18(MyTable)
             MyTable.TableName = "BMSP03_I40_18"
             Return MyTable
         Catch ex As Exception
@@ -2646,7 +2644,7 @@ Public Class frmPccI80
 
     End Sub
     '-----資料內容-----
-    Public Sub SetJOSNDataGrid_BMSP03_I40_18(ByRef MyTable As DataTable)
+    Public Sub SetJSONDataGrid_BMSP03_I40_18(ByRef MyTable As DataTable)
         ' Lists all BMSP03 rows for the key in person_seq order. With no rows, the table stays
         ' empty.
         Dim ds As New DataSet
@@ -2676,7 +2674,7 @@ Public Class frmPccI80
         Try
             Dim MyTable As New DataTable
             Call SetDataGridPrivate_BMSP04_I40_18(MyTable)
-            Call SetJOSNDataGrid_BMSP04_I40_18(MyTable)
+            Call SetJSONDataGrid_BMSP04_I40_18(MyTable)
             MyTable.TableName = "BMSP04_I40_18"
             Return MyTable
         Catch ex As Exception
@@ -2705,7 +2703,7 @@ Public Class frmPccI80
 
     End Sub
     '-----資料內容-----
-    Public Sub SetJOSNDataGrid_BMSP04_I40_18(ByRef MyTable As DataTable)
+    Public Sub SetJSONDataGrid_BMSP04_I40_18(ByRef MyTable As DataTable)
         ' Lists all BMSP04 rows for the key in person_seq order. With no rows, the table stays
         ' empty.
         Dim ds As New DataSet
@@ -2840,7 +2838,7 @@ Public Class frmPccI80
         Try
             Dim MyTable As New DataTable
             Call SetDataGridPrivate(MyTable)
-            Call SetJOSNDataGrid(MyTable, sPageNo)
+            Call SetJSONDataGrid(MyTable, sPageNo)
             MyTable.TableName = "CLSWORK_T"
             Return MyTable
         Catch ex As Exception
@@ -2873,7 +2871,7 @@ Public Class frmPccI80
 
     End Sub
     '-----資料內容-----
-    Public Sub SetJOSNDataGrid(ByRef MyTable As DataTable, ByRef sPageNo As Integer)
+    Public Sub SetJSONDataGrid(ByRef MyTable As DataTable, ByRef sPageNo As Integer)
 
         '-----逐一一行一行填入欄位並顯示------
         MyTable.Rows.Add(strIndex_key _
