@@ -26,14 +26,13 @@ namespace AxPrileRel
         
         public virtual PrileRel.Map CreateMap()
         {
-            if ((this.ocx == null))
+            if (this.ocx == null)
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CreateMap", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
             // The ocx is null until AttachInterfaces succeeds; the guard above turns that into an
             // AxHost state exception rather than a null dereference.
-            PrileRel.Map retVal =  ((PrileRel.Map)(this.ocx.CreateMap()));
-            return retVal;
+            return this.ocx.CreateMap();
         }
         
         protected override void CreateSink()
@@ -68,7 +67,7 @@ namespace AxPrileRel
             try
             {
                 // On failure ocx stays null, so CreateMap throws instead.
-                this.ocx = ((PrileRel._MapObject)(this.GetOcx()));
+                this.ocx = (PrileRel._MapObject)this.GetOcx();
             }
             catch (System.Exception )
             {
