@@ -1,6 +1,5 @@
 using System;
 using System.Text;
-using DXFUtility;
 
 namespace DXFUtility
 {
@@ -13,7 +12,7 @@ namespace DXFUtility
         /// </summary>
         public DXFDocument Read(String src)
         {
-            DXFDocument FDXFDC = new DXFDocument();
+            DXFDocument doc = new DXFDocument();
             String orgTxt = DXFUtility.My.MyProject.Computer.FileSystem.ReadAllText(src, Encoding.Default);
 
             int i = 0;
@@ -36,7 +35,7 @@ namespace DXFUtility
                         // carrying its trailing '\r'.
                         if (s.Equals("  1\r")) 
                         {
-                            FDXFDC.version = ss[i];
+                            doc.version = ss[i];
                             flgHeader = false;
                         }
                     }
@@ -52,12 +51,12 @@ namespace DXFUtility
                             {
                                 if (ss[i].Trim().Equals("LAYER"))
                                 {
-                                    if (lay != null) FDXFDC.Layers.Add(lay);
+                                    if (lay != null) doc.Layers.Add(lay);
                                     lay = new DXFLayer();
                                 }
                                 if (ss[i].Trim().Equals("ENDTAB")) 
                                 {
-                                    if (lay != null) FDXFDC.Layers.Add(lay);
+                                    if (lay != null) doc.Layers.Add(lay);
                                     flgLayer = false;
                                     lay = null;
                                     continue; 
@@ -76,7 +75,7 @@ namespace DXFUtility
                                 {
                                     if (ss[i].Trim().Equals("BLOCK"))
                                     {
-                                        if (blk != null) FDXFDC.Blocks.Add(blk);
+                                        if (blk != null) doc.Blocks.Add(blk);
                                         blk = new DXFBlock();
                                     }
                                     // Blocks end at ENDSEC rather than ENDBLK, so each block's
@@ -84,7 +83,7 @@ namespace DXFUtility
                                     // record.
                                     if (ss[i].Trim().Equals("ENDSEC"))
                                     {
-                                        if (blk != null) FDXFDC.Blocks.Add(blk);
+                                        if (blk != null) doc.Blocks.Add(blk);
                                         flgBlock = false;
                                         blk = null;
                                         continue;
@@ -101,7 +100,7 @@ namespace DXFUtility
                                     // closes the section without starting another.
                                     if(s.Equals("  0\r"))
                                     {
-                                        if (ent != null) FDXFDC.Entities.Add(ent);
+                                        if (ent != null) doc.Entities.Add(ent);
                                         if (ss[i].Trim().Equals("ENDSEC"))
                                         {
                                             flgEntity = false;
@@ -117,7 +116,7 @@ namespace DXFUtility
                     }
                 }
             }
-            return FDXFDC;
+            return doc;
         }
 
         private DXFEntity chEntityLayer(DXFEntity src, String target)
