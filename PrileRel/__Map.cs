@@ -127,6 +127,7 @@ namespace PrileRel {
 		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall | MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
 		void NotifyViewPan();
 	}
+
 	/// <summary>
 	/// Handler delegates mirror the event signatures one for one and are hidden from COM. A
 	/// signature change here must match the interface member, including every ref.
@@ -193,60 +194,4 @@ namespace PrileRel {
 
 	[ComVisible(false)]
 	public delegate void __Map_NotifyViewPanEventHandler();
-
-	/// <summary>
-	/// Values start at 1, so 0 is not a valid input type. The members follow in order as 2 to 5.
-	/// </summary>
-	[Guid("7B073390-7D30-43FF-AB38-CE530C9CCC77")]
-	public enum defUsrInputType {
-		/// <summary>
-		/// Each member names the field of defUsrInputValue that carries its value.
-		/// </summary>
-		Coord = 1,
-		ShiftValue,
-		RotationAngle,
-		ScaleFactor,
-		OffsetValue
-	}
-	/// <summary>
-	/// Sequential layout with 4-byte packing must match the native structure, so fields must keep
-	/// this order and type. ScaleFactor is a point, which allows separate scale values on the two
-	/// axes.
-	/// </summary>
-	[Guid("00A8125B-E9E6-4BD5-9B00-20CF27C67BEF")]
-	[StructLayout(LayoutKind.Sequential, Pack = 4)]
-	public struct defUsrInputValue {
-		public DPOINTAPI Coord;
-		public DPOINTAPI ShiftValue;
-		public double RotationAngle;
-		public DPOINTAPI ScaleFactor;
-		public double OffsetValue;
-	}
-	/// <summary>
-	/// Window message record in sequential layout with 4-byte packing. Field order and sizes fix
-	/// the marshalled layout, so none of them may be reordered or resized.
-	/// </summary>
-	[Guid("79EEE0A1-9307-43AB-9810-AB874C843EE4")]
-	[StructLayout(LayoutKind.Sequential, Pack = 4)]
-	public struct msg {
-		public int hwnd;
-
-		public int Message;
-
-		public int wParam;
-
-		public int lParam;
-
-		public int time;
-
-		public POINTAPI pt;
-	}
-	/// <summary>
-	/// Values start at 1, which leaves 0 outside the defined alignments.
-	/// </summary>
-	[Guid("10184182-C7BE-4A1C-9313-68434C4E2DB8")]
-	public enum defViewAlign {
-		AlignLeftTop = 1,
-		AlignCenter
-	}
 }

@@ -114,48 +114,4 @@ namespace PrileRel
         [DispId(0x6003001f), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern bool SearchObjectEx([In, Out, MarshalAs(UnmanagedType.Interface)] ref FMEOFeature QueryFeature, [In, Out, MarshalAs(UnmanagedType.Interface)] ref FMEOPipeline CliperPipeline);
     }
-
-    /// <summary>
-    /// Pack=1 with four single-byte fields gives a four-byte layout in this field order; reordering
-    /// the fields changes the native layout.
-    /// </summary>
-    [Guid("3CDE0550-DDDA-455B-B679-D8EC36948CF0"), StructLayout(LayoutKind.Sequential, Pack=1)]
-    public struct PALETTEENTRY
-    {
-        public byte peRed;
-        public byte peGreen;
-        public byte peBlue;
-        public byte peFlags;
-    }
-
-    /// <summary>
-    /// Wrapper for the points collection coclass; implementing IEnumerable lets foreach walk it
-    /// through the COM enumerator.
-    /// </summary>
-    [ComImport, Guid("0F97E6D0-5CC7-4428-BCA0-74B351839BF7"), ClassInterface(ClassInterfaceType.None)]
-    public class PointsClass : _Points, Points, IEnumerable
-    {
-        [DispId(0x60030001), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)][return: MarshalAs(UnmanagedType.Interface)]
-        public virtual extern Point Add([In, MarshalAs(UnmanagedType.Interface)] FMEOFeature feature, [In, Out, Optional, MarshalAs(UnmanagedType.BStr)] ref string sKey);
-        [DispId(0x60030002), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-        public virtual extern void Remove([In, Out, MarshalAs(UnmanagedType.Struct)] ref object vntIndexKey);
-        /// <summary>
-        /// DispId -4 is the standard COM new-enum member; the custom marshaler turns the returned
-        /// IEnumVARIANT into a managed IEnumerator. TypeLibFunc 0x40 hides the member in the type
-        /// library.
-        /// </summary>
-        [TypeLibFunc((short) 0x40), DispId(-4), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)][return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalTypeRef=typeof(EnumeratorToEnumVariantMarshaler))]
-        public virtual extern IEnumerator GetEnumerator();
-    }
-
-    /// <summary>
-    /// ComSourceInterfaces names __MapObject as the event source; the string is the
-    /// double-null-terminated interface list format the attribute expects.
-    /// </summary>
-    [ComImport, Guid("0DDF67DF-4C88-40CA-A34D-CE56103C6F98"), ClassInterface(ClassInterfaceType.None), ComSourceInterfaces("PrileRel.__MapObject\0\0"), TypeLibType((short) 0x24)]
-    public class MapObjectClass : _MapObject, MapObject, __MapObject_Event
-    {
-        [DispId(0x60030003), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)][return: MarshalAs(UnmanagedType.Interface)]
-        public virtual extern Map CreateMap();
-    }
 }

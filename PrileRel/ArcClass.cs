@@ -10,25 +10,6 @@ using FMEOBJECTSLib;
 namespace PrileRel
 {
     /// <summary>
-    /// Pack = 4 keeps the two short fields adjacent with no padding before the four-byte bmBits
-    /// field, so the struct occupies 24 bytes.
-    /// </summary>
-    [StructLayout(LayoutKind.Sequential, Pack = 4), Guid("6A8784AB-1517-4445-928A-17E245BF9190")]
-    public struct BITMAPStruct
-    {
-        public int bmType;
-        public int bmWidth;
-        public int bmHeight;
-        public int bmWidthBytes;
-        public short bmPlanes;
-        public short bmBitsPixel;
-        /// <summary>
-        /// A 32-bit int is used for the bits pointer, so this layout only matches a 32-bit process.
-        /// </summary>
-        public int bmBits;
-    }
-
-    /// <summary>
     /// A runtime-implemented class; every method below is dispatched to the COM object by its
     /// DispId, so the DispIds must match the component's type library.
     /// </summary>
@@ -127,45 +108,5 @@ namespace PrileRel
         /// </summary>
         [DispId(1610809377)]
         public virtual extern void GetStartEndPoint([In, Out, MarshalAs(UnmanagedType.Interface)] ref VBA.Collection ConnectionPoints, [In] bool CheckReverseFirst);
-    }
-
-    /// <summary>
-    /// ClassInterface value 0 is ClassInterfaceType.None.
-    /// </summary>
-    [ComImport]
-    [ClassInterface((short)0)]
-    [Guid("1596DAC5-5219-43F6-9830-376122615F48")]
-    public class ArcsClass : Arcs, _Arcs, IEnumerable
-    {
-        // Methods
-        [DispId(1610809345)]
-        [return: MarshalAs(UnmanagedType.Interface)]
-        public virtual extern PrileRel.Arc Add([In, MarshalAs(UnmanagedType.Interface)] FMEOFeature feature, [Optional, In, Out, MarshalAs(UnmanagedType.BStr)] ref string sKey);
-        /// <summary>
-        /// vntIndexKey is marshaled as a VARIANT, so either an index or a string key can be passed.
-        /// </summary>
-        [DispId(1610809346)]
-        public virtual extern void Remove([In, Out, MarshalAs(UnmanagedType.Struct)] ref object vntIndexKey);
-        /// <summary>
-        /// DispId -4 is the standard COM enumerator slot; the custom marshaler turns its
-        /// IEnumVARIANT into an IEnumerator, so foreach works over the collection.
-        /// </summary>
-        [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalTypeRef = typeof(EnumeratorToEnumVariantMarshaler))]
-        [DispId(-4)]
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
-        [TypeLibFunc((short)0x40)]
-        public virtual extern IEnumerator GetEnumerator();
-    }
-
-    /// <summary>
-    /// ClassInterface value 0 is ClassInterfaceType.None.
-    /// </summary>
-    [ComImport, Guid("A1B53944-629D-4ECE-BD9C-D1E7FB0ED62D"), ClassInterface((short)0)]
-    public class BitmapClass : Bitmap, _Bitmap
-    {
-
-        // Methods
-        [DispId(1610809355)]
-        public virtual extern bool CreateBitmapObject([In, MarshalAs(UnmanagedType.Interface)] Map pMap, [In, MarshalAs(UnmanagedType.BStr)] string FileName);
     }
 }
