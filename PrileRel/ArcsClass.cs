@@ -9,11 +9,8 @@ using FMEOBJECTSLib;
 
 namespace PrileRel
 {
-    /// <summary>
-    /// ClassInterface value 0 is ClassInterfaceType.None.
-    /// </summary>
     [ComImport]
-    [ClassInterface((short)0)]
+    [ClassInterface(ClassInterfaceType.None)]
     [Guid("1596DAC5-5219-43F6-9830-376122615F48")]
     public class ArcsClass : Arcs, _Arcs, IEnumerable
     {
@@ -33,7 +30,7 @@ namespace PrileRel
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalTypeRef = typeof(EnumeratorToEnumVariantMarshaler))]
         [DispId(-4)]
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
-        [TypeLibFunc((short)0x40)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         public virtual extern IEnumerator GetEnumerator();
     }
 }

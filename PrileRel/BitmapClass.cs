@@ -9,10 +9,7 @@ using FMEOBJECTSLib;
 
 namespace PrileRel
 {
-    /// <summary>
-    /// ClassInterface value 0 is ClassInterfaceType.None.
-    /// </summary>
-    [ComImport, Guid("A1B53944-629D-4ECE-BD9C-D1E7FB0ED62D"), ClassInterface((short)0)]
+    [ComImport, Guid("A1B53944-629D-4ECE-BD9C-D1E7FB0ED62D"), ClassInterface(ClassInterfaceType.None)]
     public class BitmapClass : Bitmap, _Bitmap
     {
 

@@ -139,7 +139,7 @@ namespace PrileRel
     /// ExtDB's default interface: the members ExtDBClass implements. The type library's Guid is
     /// not known here, so neither interface is bound to COM.
     /// </summary>
-    [TypeLibType(4304)]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _ExtDB
     {
         [DispId(1610809350)]

@@ -11,7 +11,7 @@ namespace PrileRel
     /// ComImport class: every member below is implemented by the COM component, and calls dispatch
     /// by the DispId values, so those must not change.
     /// </summary>
-    [ComImport, Guid("18F3EEA1-A54F-4063-A292-2A9720F2666F"), ClassInterface((short) 0)]
+    [ComImport, Guid("18F3EEA1-A54F-4063-A292-2A9720F2666F"), ClassInterface(ClassInterfaceType.None)]
     public class LabelClass : _Label, Label
     {
         /// <summary>

@@ -11,7 +11,7 @@ namespace PrileRel
     /// <summary>
     /// Collection of labels that also supports foreach through the COM enumerator.
     /// </summary>
-    [ComImport, ClassInterface((short) 0), Guid("C2F5DF44-17C1-453A-AEC6-2910F490E076")]
+    [ComImport, ClassInterface(ClassInterfaceType.None), Guid("C2F5DF44-17C1-453A-AEC6-2910F490E076")]
     public class LabelsClass : _Labels, Labels, IEnumerable
     {
         /// <summary>
@@ -29,7 +29,7 @@ namespace PrileRel
         /// Dispatch id -4 is the standard COM enumerator id, converted to an IEnumerator by the
         /// custom marshaler.
         /// </summary>
-        [DispId(-4), TypeLibFunc((short) 0x40), MethodImpl(MethodImplOptions.InternalCall)][return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
+        [DispId(-4), TypeLibFunc(TypeLibFuncFlags.FHidden), MethodImpl(MethodImplOptions.InternalCall)][return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
         public virtual extern IEnumerator GetEnumerator();
     }
 }

@@ -13,7 +13,7 @@ namespace PrileRel
     /// ComSourceInterfaces string is a NUL-separated list of event interfaces, ending in a double
     /// NUL; keep that terminator if it is edited.
     /// </summary>
-    [ComSourceInterfaces("PrileRel.__Map\x0000\x0000"), TypeLibType((short) 2), Guid("C60B6DE2-E90B-417C-B5F7-8B82162AEDF5"), ClassInterface((short) 0), ComImport]
+    [ComSourceInterfaces("PrileRel.__Map\x0000\x0000"), TypeLibType(TypeLibTypeFlags.FCanCreate), Guid("C60B6DE2-E90B-417C-B5F7-8B82162AEDF5"), ClassInterface(ClassInterfaceType.None), ComImport]
     public class MapClass : _Map, Map, __Map_Event
     {
         [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60030020)]

@@ -11,7 +11,7 @@ namespace PrileRel
 	/// COM interface for one line geometry; the DispIds here must stay in type-library order and
 	/// value, because callers bind by DispId.
 	/// </summary>
-	[TypeLibType(4304)]
+	[TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	[Guid("62a40835-a92e-409b-8b46-006e9892b46b")]
 	[ComImport]
 	public interface _Arc

@@ -8,7 +8,7 @@ namespace PrileRel
 	/// <summary>
 	/// Collection of Arc objects keyed by optional string.
 	/// </summary>
-	[TypeLibType(4304)]
+	[TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	[Guid("0907c1db-5f60-41d2-afde-9441cad8de19")]
 	[ComImport]
 	public interface _Arcs : IEnumerable
@@ -27,7 +27,7 @@ namespace PrileRel
 		/// DispId -4 is the standard COM enumerator slot; the custom marshaler turns its
 		/// IEnumVARIANT into a .NET IEnumerator so foreach works.
 		/// </summary>
-		[TypeLibFunc(64)]
+		[TypeLibFunc(TypeLibFuncFlags.FHidden)]
 		[DispId(-4)]
 		[return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
 		new IEnumerator GetEnumerator();

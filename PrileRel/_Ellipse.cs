@@ -9,7 +9,7 @@ namespace PrileRel
     /// registered type library, because late-bound calls are dispatched by these numbers, not by
     /// the method names.
     /// </summary>
-    [ComImport, Guid("D5C70E35-BB29-4EC5-9701-05C078B30C7D"), TypeLibType((short) 0x10d0)]
+    [ComImport, Guid("D5C70E35-BB29-4EC5-9701-05C078B30C7D"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _Ellipse
     {
         /// <summary>

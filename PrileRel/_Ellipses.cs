@@ -8,7 +8,7 @@ namespace PrileRel
     /// <summary>
     /// Keyed COM collection of Ellipse objects.
     /// </summary>
-    [ComImport, Guid("0A7063C2-6D23-47FD-BEDB-F3C9704DBB5D"), TypeLibType((short) 0x10d0)]
+    [ComImport, Guid("0A7063C2-6D23-47FD-BEDB-F3C9704DBB5D"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _Ellipses : IEnumerable
     {
         /// <summary>
@@ -26,7 +26,7 @@ namespace PrileRel
         /// DispId -4 is DISPID_NEWENUM. The custom marshaler wraps the IEnumVARIANT as an
         /// IEnumerator, which lets foreach work over the collection.
         /// </summary>
-        [DispId(-4), TypeLibFunc((short) 0x40), MethodImpl(MethodImplOptions.InternalCall)]
+        [DispId(-4), TypeLibFunc(TypeLibFuncFlags.FHidden), MethodImpl(MethodImplOptions.InternalCall)]
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
         IEnumerator GetEnumerator();
     }

@@ -10,7 +10,7 @@ namespace PrileRel
 	/// native method.
 	/// </summary>
 	[ComImport]
-	[TypeLibType(4304)]
+	[TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	[Guid("42E42E68-D41A-477D-A908-0871C5C182BA")]
 	public interface _Map
 	{

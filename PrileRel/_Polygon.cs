@@ -11,7 +11,7 @@ namespace PrileRel
     /// TypeLibType 4304 sets the hidden, dual, nonextensible and dispatchable flags. The Guid must
     /// match the registered interface, or the cast from the COM object fails at run time.
     /// </summary>
-    [TypeLibType(4304)]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     [Guid("FE01723A-D266-4CBC-B088-F625B7AFED4A")]
     [ComImport]
     public interface _Polygon

@@ -10,7 +10,7 @@ namespace PrileRel
     /// COM interface for a line feature; calls go through the component by DispId, so each DispId
     /// must stay the same as in the type library, or the call reaches a different member.
     /// </summary>
-    [ComImport, TypeLibType((short) 0x10d0), Guid("D6E9A3C7-C3C4-4C14-A95E-CB1CEF9088D0")]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), Guid("D6E9A3C7-C3C4-4C14-A95E-CB1CEF9088D0")]
     public interface _Polyline
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x60030006)]

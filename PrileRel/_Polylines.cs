@@ -10,7 +10,7 @@ namespace PrileRel
     /// <summary>
     /// TypeLibType 4304 equals 0x10d0, the same flags as on _Polyline.
     /// </summary>
-    [ComImport, TypeLibType(4304), Guid("A0D08FAA-D0AF-44CB-95D0-573C6A2117EF")]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), Guid("A0D08FAA-D0AF-44CB-95D0-573C6A2117EF")]
     public interface _Polylines : IEnumerable
     {
         /// <summary>
@@ -30,7 +30,7 @@ namespace PrileRel
         /// enumerator into a .NET IEnumerator, and that is what lets foreach work over the
         /// collection.
         /// </summary>
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(0x40), DispId(-4)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FHidden), DispId(-4)]
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
         IEnumerator GetEnumerator();
     }

@@ -11,7 +11,7 @@ namespace PrileRel
     /// the registered interface; inserting, removing or reordering a member shifts every later call
     /// to the wrong native entry.
     /// </summary>
-    [ComImport, Guid("4B2B2F8A-6BAB-4A4A-BE74-F8915C6A328D"), TypeLibType(4304)]
+    [ComImport, Guid("4B2B2F8A-6BAB-4A4A-BE74-F8915C6A328D"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _Process
     {
         /// <summary>

@@ -10,7 +10,7 @@ namespace PrileRel
     /// Theme binding. ClassInfo is exposed as a get_/set_ pair that shares one DispId, which is how
     /// COM represents a single property.
     /// </summary>
-    [ComImport, Guid("835BF86C-224D-4ED2-AE05-EA5EFEF5977F"), TypeLibType(4304)]
+    [ComImport, Guid("835BF86C-224D-4ED2-AE05-EA5EFEF5977F"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _Theme
     {
         /// <summary>

@@ -8,7 +8,7 @@ namespace PrileRel
     /// <summary>
     /// Theme collection. Inheriting IEnumerable lets C# foreach walk it through the COM enumerator.
     /// </summary>
-    [ComImport, Guid("32F6AC92-1B11-45FA-B02F-5BFE25D93ABC"), TypeLibType(4304)]
+    [ComImport, Guid("32F6AC92-1B11-45FA-B02F-5BFE25D93ABC"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _Themes : IEnumerable
     {
         /// <summary>

@@ -10,7 +10,7 @@ namespace PrileRel
     /// View binding. It is dual like the others, so member order must follow the component's
     /// interface layout.
     /// </summary>
-    [ComImport, Guid("7EFBC3C9-A367-4364-81CE-B81B2BB5D935"), TypeLibType(4304)]
+    [ComImport, Guid("7EFBC3C9-A367-4364-81CE-B81B2BB5D935"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _View
     {
         [DispId(1610809374), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
