@@ -64,7 +64,7 @@ Public Class BcmsUtility
     ''' Expects "layer,objectid,x,y". Fewer than four fields throws, and X and Y are converted from
     ''' text implicitly.
     ''' </summary>
-    Public Shared Function StringToSearchEnptyStruts(ByVal src As String) As SearchEntityStruct
+    Public Shared Function StringToSearchEntityStruct(ByVal src As String) As SearchEntityStruct
         Dim se As SearchEntityStruct = New SearchEntityStruct
         Dim mss = src.Split(",")
         se.LayerName = mss(0)
@@ -294,7 +294,7 @@ Public Class BcmsUtility
     ''' <summary>
     ''' The reference point is the top-left corner of the object's extent (Left, Top).
     ''' </summary>
-    Public Shared Function objectToSearchEnptyStruts(ByVal obj As OBJ_ENTITY) As SearchEntityStruct
+    Public Shared Function objectToSearchEntityStruct(ByVal obj As OBJ_ENTITY) As SearchEntityStruct
         Dim se As SearchEntityStruct = New SearchEntityStruct
         se.ObjectId = obj.ObjectId
         se.LayerName = obj.LayerName
@@ -317,7 +317,7 @@ Public Class BcmsUtility
     Public Shared Function getPointArray(ByVal obj As OBJ_ENTITY, ByRef pMap As Map) As Array
         Dim pts() As IOPointStruct = {}
         Dim pts2() As IOAttrStruct = {}
-        Dim se As SearchEntityStruct = objectToSearchEnptyStruts(obj)
+        Dim se As SearchEntityStruct = objectToSearchEntityStruct(obj)
         Dim objType As ObjectTypeDefine = ObjectTypeDefine.ftNull
         Dim tstr As String = ""
         Dim theigth, twidth As Double
@@ -346,7 +346,7 @@ Public Class BcmsUtility
     Public Shared Function getAttrArray(ByVal obj As OBJ_ENTITY, ByRef pMap As Map) As Array
         Dim pts() As IOAttrStruct = {}
         Dim pts2() As IOPointStruct = {}
-        Dim se As SearchEntityStruct = objectToSearchEnptyStruts(obj)
+        Dim se As SearchEntityStruct = objectToSearchEntityStruct(obj)
         Dim objType As ObjectTypeDefine = ObjectTypeDefine.ftNull
         Dim tstr As String = ""
         Dim theigth, twidth As Double
