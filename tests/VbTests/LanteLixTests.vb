@@ -37,11 +37,11 @@ Public Class LanteLixTests
 
     <Fact>
     Public Sub SearchStructsAndRectsComeFromTextAndObjects()
-        Dim se = BcmsUtility.StringToSearchEnptyStruts("LAND,17,1.5,2.5")
+        Dim se = BcmsUtility.StringToSearchEntityStruct("LAND,17,1.5,2.5")
         Assert.Equal("LAND|17|1.5|2.5", String.Join("|", se.LayerName, se.ObjectId, se.RefPoint.X, se.RefPoint.Y))
-        Assert.Throws(Of IndexOutOfRangeException)(Function() BcmsUtility.StringToSearchEnptyStruts("LAND,17"))
+        Assert.Throws(Of IndexOutOfRangeException)(Function() BcmsUtility.StringToSearchEntityStruct("LAND,17"))
         Dim obj As New OBJ_ENTITY With {.ObjectId = "9", .LayerName = "BLD", .ObjExt = New DoubleRECT With {.Left = 1, .Top = 4, .Right = 3, .Bottom = 2}}
-        Dim fromObj = BcmsUtility.objectToSearchEnptyStruts(obj)
+        Dim fromObj = BcmsUtility.objectToSearchEntityStruct(obj)
         Assert.Equal("BLD|9|1|4", String.Join("|", fromObj.LayerName, fromObj.ObjectId, fromObj.RefPoint.X, fromObj.RefPoint.Y))
         Dim r = BcmsUtility.objectToDoubleRect(obj)
         Assert.Equal({1.0, 4.0, 3.0, 2.0}, {r.Left, r.Top, r.Right, r.Bottom})
