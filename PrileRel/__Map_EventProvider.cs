@@ -98,7 +98,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_OnMonitoringDelegate != null && ((pSinkHelper.m_OnMonitoringDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_OnMonitoringDelegate != null && pSinkHelper.m_OnMonitoringDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						// The sink leaves the list before Unadvise is called. If Unadvise throws,
 						// the subscription is still dropped on the managed side, and the lock is
@@ -156,7 +156,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_OnMoveOverMarkPointDelegate != null && ((pSinkHelper.m_OnMoveOverMarkPointDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_OnMoveOverMarkPointDelegate != null && pSinkHelper.m_OnMoveOverMarkPointDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -205,7 +205,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifyTreePanelShowStatusDelegate != null && ((pSinkHelper.m_NotifyTreePanelShowStatusDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifyTreePanelShowStatusDelegate != null && pSinkHelper.m_NotifyTreePanelShowStatusDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -254,7 +254,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifyMouseMoveDelegate != null && ((pSinkHelper.m_NotifyMouseMoveDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifyMouseMoveDelegate != null && pSinkHelper.m_NotifyMouseMoveDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -303,7 +303,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifyMouseDownDelegate != null && ((pSinkHelper.m_NotifyMouseDownDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifyMouseDownDelegate != null && pSinkHelper.m_NotifyMouseDownDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -352,7 +352,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifyMouseDblClickDelegate != null && ((pSinkHelper.m_NotifyMouseDblClickDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifyMouseDblClickDelegate != null && pSinkHelper.m_NotifyMouseDblClickDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -401,7 +401,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifySelectAreaDelegate != null && ((pSinkHelper.m_NotifySelectAreaDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifySelectAreaDelegate != null && pSinkHelper.m_NotifySelectAreaDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -450,7 +450,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifyScaleChangedDelegate != null && ((pSinkHelper.m_NotifyScaleChangedDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifyScaleChangedDelegate != null && pSinkHelper.m_NotifyScaleChangedDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -499,7 +499,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifyOnProgressDelegate != null && ((pSinkHelper.m_NotifyOnProgressDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifyOnProgressDelegate != null && pSinkHelper.m_NotifyOnProgressDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -548,7 +548,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifyMeasureDistanceDelegate != null && ((pSinkHelper.m_NotifyMeasureDistanceDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifyMeasureDistanceDelegate != null && pSinkHelper.m_NotifyMeasureDistanceDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -597,7 +597,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifyMeasureAreaDelegate != null && ((pSinkHelper.m_NotifyMeasureAreaDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifyMeasureAreaDelegate != null && pSinkHelper.m_NotifyMeasureAreaDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -646,7 +646,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifyViewOPChangedDelegate != null && ((pSinkHelper.m_NotifyViewOPChangedDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifyViewOPChangedDelegate != null && pSinkHelper.m_NotifyViewOPChangedDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -695,7 +695,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifyOverlapClippedObjectDelegate != null && ((pSinkHelper.m_NotifyOverlapClippedObjectDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifyOverlapClippedObjectDelegate != null && pSinkHelper.m_NotifyOverlapClippedObjectDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -744,7 +744,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifyModifyObjectDelegate != null && ((pSinkHelper.m_NotifyModifyObjectDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifyModifyObjectDelegate != null && pSinkHelper.m_NotifyModifyObjectDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -793,7 +793,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifyModifyLayerDelegate != null && ((pSinkHelper.m_NotifyModifyLayerDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifyModifyLayerDelegate != null && pSinkHelper.m_NotifyModifyLayerDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -842,7 +842,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_OnSetThemeDelegate != null && ((pSinkHelper.m_OnSetThemeDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_OnSetThemeDelegate != null && pSinkHelper.m_OnSetThemeDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -891,7 +891,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifySymbolLibShowStatusDelegate != null && ((pSinkHelper.m_NotifySymbolLibShowStatusDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifySymbolLibShowStatusDelegate != null && pSinkHelper.m_NotifySymbolLibShowStatusDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -940,7 +940,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_OnClickShowBmpDelegate != null && ((pSinkHelper.m_OnClickShowBmpDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_OnClickShowBmpDelegate != null && pSinkHelper.m_OnClickShowBmpDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -989,7 +989,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_OnMouseMoveShowBmpDelegate != null && ((pSinkHelper.m_OnMouseMoveShowBmpDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_OnMouseMoveShowBmpDelegate != null && pSinkHelper.m_OnMouseMoveShowBmpDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -1038,7 +1038,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifyDBConnectionDelegate != null && ((pSinkHelper.m_NotifyDBConnectionDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifyDBConnectionDelegate != null && pSinkHelper.m_NotifyDBConnectionDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -1087,7 +1087,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifyUndoRedoStatusDelegate != null && ((pSinkHelper.m_NotifyUndoRedoStatusDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifyUndoRedoStatusDelegate != null && pSinkHelper.m_NotifyUndoRedoStatusDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -1136,7 +1136,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifySelectObjectStatusDelegate != null && ((pSinkHelper.m_NotifySelectObjectStatusDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifySelectObjectStatusDelegate != null && pSinkHelper.m_NotifySelectObjectStatusDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -1185,7 +1185,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifyPasteObjectStatusDelegate != null && ((pSinkHelper.m_NotifyPasteObjectStatusDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifyPasteObjectStatusDelegate != null && pSinkHelper.m_NotifyPasteObjectStatusDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -1234,7 +1234,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifyDBChangeTableDelegate != null && ((pSinkHelper.m_NotifyDBChangeTableDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifyDBChangeTableDelegate != null && pSinkHelper.m_NotifyDBChangeTableDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -1283,7 +1283,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifyDBChangeRecordDelegate != null && ((pSinkHelper.m_NotifyDBChangeRecordDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifyDBChangeRecordDelegate != null && pSinkHelper.m_NotifyDBChangeRecordDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -1332,7 +1332,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifyBeginProgressDelegate != null && ((pSinkHelper.m_NotifyBeginProgressDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifyBeginProgressDelegate != null && pSinkHelper.m_NotifyBeginProgressDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {
@@ -1381,7 +1381,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++) {
 					PrileRel.__Map_SinkHelper pSinkHelper = (PrileRel.__Map_SinkHelper) m_aEventSinkHelpers[index];
-					if (pSinkHelper.m_NotifyViewPanDelegate != null && ((pSinkHelper.m_NotifyViewPanDelegate.Equals(h) ? 1 : 0) & 0xff) != 0) {
+					if (pSinkHelper.m_NotifyViewPanDelegate != null && pSinkHelper.m_NotifyViewPanDelegate.Equals(h)) {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(pSinkHelper.m_dwCookie);
 						if (count > 1) {

@@ -192,15 +192,15 @@ namespace PrileRel
         }
 
         /// <summary>
-        /// entity and handled are passed by ref, so the control sees any change the handler makes
+        /// resultObject and cancel are passed by ref, so the control sees any change the handler makes
         /// to them. The five strings are passed by value, so changing them in the handler has no
         /// effect on the control.
         /// </summary>
-        public void NotifyOverlapClippedObject(string text1, string text2, string text3, string text4, string text5, ref LannezaDrawP.OBJ_ENTITY entity, ref bool handled)
+        public void NotifyOverlapClippedObject(string refLayerName, string sourceLayerName, string resultLayerName, string refObjectId, string sourceObjectId, ref LannezaDrawP.OBJ_ENTITY resultObject, ref bool cancel)
         {
             if (this.m_NotifyOverlapClippedObjectDelegate != null)
             {
-                this.m_NotifyOverlapClippedObjectDelegate(text1, text2, text3, text4, text5, ref entity, ref handled);
+                this.m_NotifyOverlapClippedObjectDelegate(refLayerName, sourceLayerName, resultLayerName, refObjectId, sourceObjectId, ref resultObject, ref cancel);
             }
         }
 
