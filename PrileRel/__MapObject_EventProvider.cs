@@ -24,9 +24,9 @@ namespace PrileRel
 			// The connection point is looked up on the container by this interface ID; the found
 			// point is only stored here, and sinks are attached to it later.
 			IConnectionPoint pCP = null;
-			Guid g = new Guid((uint)0x76bedff8,(ushort)0xb8cb,(ushort)0x42d7,(byte)161,(byte)157,(byte)24,(byte)207,(byte)67,(byte)202,(byte)203,(byte)171);
+			Guid g = new Guid(0x76bedff8, 0xb8cb, 0x42d7, 161, 157, 24, 207, 67, 202, 203, 171);
 			m_ConnectionPointContainer.FindConnectionPoint(ref g, out pCP);
-			m_ConnectionPoint = (IConnectionPoint) pCP;
+			m_ConnectionPoint = pCP;
             // Sink helpers are kept so each one's cookie can be passed back when it is
             // disconnected.
             m_aEventSinkHelpers = new System.Collections.ArrayList();

@@ -47,7 +47,7 @@ internal sealed partial class __Map_EventProvider : PrileRel.__Map_Event, IDispo
 		// If the container has no connection point for this GUID, FindConnectionPoint fails and
 		// throws a COMException. The list is then never created, so the next add tries Init again.
 		m_ConnectionPointContainer.FindConnectionPoint(ref g, out pCP);
-		m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint) pCP;
+		m_ConnectionPoint = pCP;
 		// The list is created last, so it exists only after a connection point has been found.
 		m_aEventSinkHelpers = new System.Collections.ArrayList();
 	}
